@@ -18,27 +18,6 @@ Partial Public Class Form6
     ' UPGRADE_NOTE: i was upgraded to intI.
     Dim intI As Integer
 
-    Friend WithEvents txtO As System.Windows.Forms.TextBox
-    Friend WithEvents txtSL5 As System.Windows.Forms.TextBox
-    Friend WithEvents txtSL4 As System.Windows.Forms.TextBox
-    Friend WithEvents txtSL3 As System.Windows.Forms.TextBox
-    Friend WithEvents txtSL2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtSL1 As System.Windows.Forms.TextBox
-    Friend WithEvents txtOB5 As System.Windows.Forms.TextBox
-    Friend WithEvents txtOB4 As System.Windows.Forms.TextBox
-    Friend WithEvents txtOB3 As System.Windows.Forms.TextBox
-    Friend WithEvents txtOB2 As System.Windows.Forms.TextBox
-    Friend WithEvents txtOB1 As System.Windows.Forms.TextBox
-    Friend WithEvents lblOB As System.Windows.Forms.Label
-    Friend WithEvents opt2 As System.Windows.Forms.RadioButton
-    Friend WithEvents Opt1 As System.Windows.Forms.RadioButton
-    Friend WithEvents btnHide As System.Windows.Forms.Button
-    Friend WithEvents btnShow As System.Windows.Forms.Button
-    Friend WithEvents txtSL As System.Windows.Forms.TextBox
-    Friend WithEvents lblN2 As System.Windows.Forms.Label
-    Friend WithEvents Chart1 As System.Windows.Forms.DataVisualization.Charting.Chart
-    Friend WithEvents lblTime As System.Windows.Forms.Label
-    Friend WithEvents btnShow1 As System.Windows.Forms.Button
 
     ''' <summary>
     ''' Any edit enables both option buttons.
