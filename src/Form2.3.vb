@@ -8,7 +8,7 @@ Partial Public Class Form2
         ' Versines fill sngV from index 1, and after the loop intK is their count, 0 for an empty
         ' file. Val turns a non-numeric entry into 0.
         intK = 1  'Default assigned
-        FileOpen(1, OFD1.FileName, OpenMode.Input)
+        FileOpen(1, txtFI.Text, OpenMode.Input)
         While Not EOF(1)
             Input(1, txtV.Text)
             sngV(intK) = Val(txtV.Text)

@@ -314,8 +314,8 @@ Partial Public Class Form2
         intQ = 0
         While sngD < sngA
             sngV5 = sngV1(2) - sngV1(1)
-            ' Reads sngV1(intK + 1), so the array must hold at least intK + 1 elements.
-            For intI = 2 To intK
+            ' The same pairs as the smoothing below, up to the last station.
+            For intI = 1 To intK - 1
                 If sngV5 < (Abs(sngV1(intI + 1) - sngV1(intI))) Then
                     sngV5 = Abs(sngV1(intI + 1) - sngV1(intI))
                 End If

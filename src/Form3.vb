@@ -102,6 +102,8 @@ Public Class Form3
             Form2.btnFI.Visible = True
             Form2.txtFI.Visible = True
             Form2.btnVeShow.Visible = True
+            Form2.btnVeShow.Enabled = True
+            Form2.btnNeed.Enabled = True
 
         End If
         If Form1.opt2.Checked Then

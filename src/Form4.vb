@@ -119,6 +119,8 @@ Public Class Form4
             lblN8.Enabled = True
             lblN6.Text = "Designed as true Circular Curve"
             lblN6.Visible = True
+            lblN7.Visible = True
+            lblN8.Visible = True
             lblN7.Text = "Max stn to stn Versine variation in circular portion (mm)"
             lblN8.Text = Format(sngMaxvar, "####")
             txtV1.Text = Format(sngPV, "###.#")
@@ -349,12 +351,12 @@ Public Class Form4
         If 0.5 * Math.Abs(sngS(intK)) <= 3 * intCS Then
             Do While Math.Abs(sngS(intK)) >= 0.25
                 ' Each pass takes sngCI off intJ versines after the curve start and adds it to
-                ' intJ versines counted back from intK17+2*intJ, then recomputes slews. It repeats
+                ' intJ versines counted back from intK14+2*intJ, then recomputes slews. It repeats
                 ' until the end slew is under 0.25 mm.
                 sngCI = (0.5 * sngS(intK)) / intCS
                 For intI = 1 To intJ
                     sngV1(intK14 + 1 + (intI - 1)) = sngV1(intK14 + 1 + (intI - 1)) - sngCI
-                    sngV1(intK17 + (2 * intJ) - (intI - 1)) = sngV1(intK17 + (2 * intJ) - (intI - 1)) + sngCI
+                    sngV1(intK14 + (2 * intJ) - (intI - 1)) = sngV1(intK14 + (2 * intJ) - (intI - 1)) + sngCI
                 Next intI 'intI-For including correcting couple in V(P) for neutralising residual slew
                 Call Slews()
             Loop
@@ -808,5 +810,43 @@ Case4:
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         lblTime.Text = Date.Now
+    End Sub
+
+    Private Sub btnFI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFI.Click
+        OFD1.ShowDialog()
+        txtFI.Text = OFD1.FileName
+    End Sub
+
+    Private Sub Chk1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk1.CheckedChanged
+        lblO.Visible = Chk1.Checked
+        txtO.Visible = Chk1.Checked
+        btnGO.Visible = Chk1.Checked
+        ' Unchecking hides and clears every obligatory point and slew entry.
+        If Not Chk1.Checked Then
+            txtO.Text = ""
+            intOB = 0
+            btnGO_Click(btnGO, EventArgs.Empty)
+            lblOB.Visible = False
+            txtSL.Visible = False
+            txtOB1.Text = "" : txtOB2.Text = "" : txtOB3.Text = "" : txtOB4.Text = "" : txtOB5.Text = ""
+            txtSL1.Text = "" : txtSL2.Text = "" : txtSL3.Text = "" : txtSL4.Text = "" : txtSL5.Text = ""
+        End If
+    End Sub
+
+    Private Sub btnGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGO.Click
+        intOB = Val(txtO.Text)
+        ' Only five obligatory point and slew box pairs exist, so the count is capped at 5.
+        If intOB > 5 Then
+            intOB = 5
+            txtO.Text = 5
+        End If
+        lblOB.Visible = True
+        txtSL.Visible = True
+        ' The count shows that many OB and SL boxes and hides the rest.
+        txtOB1.Visible = intOB >= 1 : txtSL1.Visible = intOB >= 1
+        txtOB2.Visible = intOB >= 2 : txtSL2.Visible = intOB >= 2
+        txtOB3.Visible = intOB >= 3 : txtSL3.Visible = intOB >= 3
+        txtOB4.Visible = intOB >= 4 : txtSL4.Visible = intOB >= 4
+        txtOB5.Visible = intOB >= 5 : txtSL5.Visible = intOB >= 5
     End Sub
 End Class

@@ -34,13 +34,20 @@ Public Class Form5
             txtL1.Focus()
         End If
         btnVeShow.Enabled = True
+        ' Mono draws no text in a cell whose content is shorter than a line of its font, as these
+        ' raised-border rows in 11.25 pt are at the default height; Windows clips the text. The
+        ' rows are given the 24 pixels that Show_Results sizes the grids for.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Grid1.RowTemplate.Height = 24
+            Grid3.RowTemplate.Height = 24
+        End If
     End Sub
 
     Private Sub btnCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompute.Click
         intI = 1
         ' The answer stored in intP(4) must be kept here. Only the prompt results are cleared.
         While intI <= 6
-            intP(intI) = 0
+            If intI <> 4 Then intP(intI) = 0
             intI = intI + 1
         End While
         If Chk1.Checked = False And Chk2.Checked = False Then
@@ -68,10 +75,10 @@ Public Class Form5
             intK11 = intK20 + intK9
             ' The leading range must cover at least 1.5 transition lengths. For example, L = 10
             ' and first station 1 require intK11 >= 15, and 15 is then suggested.
-            If intK11 < 1.5 * intL + intK9 Then
+            If intK11 < 1.5 * intL Then
                 intP(5) = MsgBox("Station number to which correction is required need be changed !", 0, "Proposed station number to which correction required does not ensure required transition length")
                 lblK30.Text = "Earliest Station Number to which Correction is required be changed to"
-                txtK30.Text = Int(1.5 * intL + intK9 + 0.5)
+                txtK30.Text = Int(1.5 * intL - intK9 + 0.5)
                 lblK30.Visible = True
                 txtK30.Visible = True
                 Exit Sub
@@ -253,13 +260,14 @@ Public Class Form5
     Sub Read_ExVersines()
         strFI = txtFI.Text
         intK = 1
-        ' Each value read goes into the next index from 1. intK ends one past the last index
+        ' Each value read goes into the next index from 1, and intK ends at the last index
         ' filled. The arrays stop at index 300.
         FileOpen(1, strFI, OpenMode.Input)
         While Not EOF(1)
             Input(1, sngV(intK))
             intK = intK + 1
         End While
+        intK = intK - 1
         lblK.Visible = True
         txtK.Visible = True
         txtK.Text = Format(intK, "###")
@@ -270,6 +278,7 @@ Public Class Form5
     Private Sub btnVeShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVeShow.Click
         Call Read_ExVersines()
         Grid2.Visible = True
+        Grid2.RowCount = 1
         Grid2.Height = 500
         intK9 = Val(txtK9.Text)
         intK9 = 1 - intK9
@@ -413,6 +422,12 @@ Public Class Form5
         btnShow.Visible = False
         btnHide.Enabled = True
         btnHide.Visible = True
+        Chart1.Series("Ex. Versines").Points.Clear()
+        Chart1.Series("Proposed Versines").Points.Clear()
+        Chart1.Series("Slews").Points.Clear()
+        Chart2.Series("Ex. Versines").Points.Clear()
+        Chart2.Series("Proposed Versines").Points.Clear()
+        Chart2.Series("Slews").Points.Clear()
         If Chk1.Checked = True Then
             Chart1.Visible = True
             Chart1.Top = 45
@@ -423,12 +438,6 @@ Public Class Form5
             Else
                 Chart1.Width = 500
                 Chart1.Height = 450
-                Chart1.Series("Ex. Versines").Points.Clear()
-                Chart1.Series("Proposed Versines").Points.Clear()
-                Chart1.Series("Slews").Points.Clear()
-                Chart2.Series("Ex. Versines").Points.Clear()
-                Chart2.Series("Proposed Versines").Points.Clear()
-                Chart2.Series("Slews").Points.Clear()
             End If
             For intI = 1 To intK11
                 Chart1.Series("Ex. Versines").Points.AddXY(intI - intK9, sngV(intI))

@@ -119,7 +119,7 @@ Public Class Form6
             intP(3) = MsgBox("Select Input file !", , "Forgot to select input file")
             If intP(3) = 1 Then Exit Sub
         End If
-        If txtL2.Text = "" Then
+        If txtL1.Text = "" Then
             intP(4) = MsgBox("Enter Transition Length!", , "Forgot to give Transition Length Particulars")
             If intP(4) = 1 Then Exit Sub
         End If
@@ -210,7 +210,7 @@ Public Class Form6
             ' this conversion throws on non-numeric text.
             sngL = txtL2.Text
             Call case2()
-            lblL.Visible = True
+            lblV1.Visible = True
             txtV1.Enabled = True
             txtV1.Visible = True
             txtV1.Text = Format(sngPV(1), "###.#")
@@ -328,7 +328,7 @@ Public Class Form6
                                     If intI > intK22 And intI <= intK23 Then
                                         sngV1(intI) = sngPV(2) - (intK22 + 1 - sngK15) * sngQ - (intI - (intK22 + 1)) * sngQ
                                     Else
-                                        If intI > intK23 + 1 Then
+                                        If intI > intK23 Then
                                             sngV1(intI) = 0
                                         End If
                                     End If
@@ -541,6 +541,7 @@ ERASE_TAB:
             Input(1, sngV(intK))
             intK = intK + 1
         Loop
+        intK = intK - 1
 
         lblK.Visible = True
         txtK.Visible = True

@@ -170,6 +170,11 @@ Public Class Form7
             txtLbegin.Visible = True
             txtLend.Visible = True
 
+            ' The radius is recomputed from the rounded-up length, so it is never below the route
+            ' value, and the levels below use it. Example: 70 m at 1.5% gives 4667 instead of 4000.
+            intRadius = (Math.Abs(intCurlen * 100 / sngDIFF))
+            txtRadius.Text = Format(intRadius, "#####")
+
             sngRl(0) = sngRlbegin
             sngCh(0) = sngChbegin
             For intI = 0 To intK
@@ -188,10 +193,6 @@ Public Class Form7
                     (10 * intI * (intCurlen - 10 * intI)) / (2 * intRadius)
                 End If
             Next
-            ' The radius is recomputed from the rounded-up length, so it is never below the route
-            ' value. Example: 70 m at 1.5% gives 4667 instead of 4000.
-            intRadius = (Math.Abs(intCurlen * 100 / sngDIFF))
-            txtRadius.Text = Format(intRadius, "#####")
             lblChBegin.Visible = True
             lblChend.Visible = True
             txtChbegin.Visible = True

@@ -48,6 +48,7 @@ Public Module Dialogs
             Exit Sub
         End If
         Seen.Add(strText)
+
         Dim strAnswer As String = mAnswers.Dequeue()
         Dim btn As Button = FindButton(frmDialog, strAnswer)
         If btn Is Nothing Then
@@ -88,7 +89,10 @@ Public Module Dialogs
 
     Private Function FindEntry(ByVal frm As Form) As Control
         For Each ctl As Control In All(frm)
-            If (TypeOf ctl Is TextBox OrElse TypeOf ctl Is ComboBox) AndAlso ctl.Visible AndAlso ctl.Enabled Then Return ctl
+            Dim cbo As ComboBox = TryCast(ctl, ComboBox)
+            If cbo IsNot Nothing AndAlso cbo.GetType() IsNot GetType(ComboBox) Then Continue For
+            If cbo IsNot Nothing AndAlso cbo.DropDownStyle = ComboBoxStyle.DropDownList Then Continue For
+            If (TypeOf ctl Is TextBox OrElse cbo IsNot Nothing) AndAlso ctl.Visible AndAlso ctl.Enabled Then Return ctl
         Next
         Throw New InvalidOperationException("No entry box in " & frm.Text)
     End Function
