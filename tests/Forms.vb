@@ -34,6 +34,42 @@ Public MustInherit Class FormTest
         Return frm
     End Function
 
+    ' The versines of a data file, one a line.
+    Public Shared Function Versines(ByVal strFile As String) As Single()
+        If Not File.Exists(strFile) Then strFile = DataFile(strFile)
+        Return File.ReadAllLines(strFile).Where(Function(s) s.Trim() <> "").Select(Function(s) CSng(Val(s))).ToArray()
+    End Function
+
+    ' The lines of a written file that start with at least intCount numbers: those numbers.
+    Public Shared Function NumberRows(ByVal strFile As String, ByVal intCount As Integer) As List(Of Double())
+        Dim rows As New List(Of Double())
+        For Each strLine In File.ReadAllLines(strFile)
+            Dim dbl As New List(Of Double)
+            For Each strWord In strLine.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+                Dim dblValue As Double
+                If Not Double.TryParse(strWord, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dblValue) Then Exit For
+                dbl.Add(dblValue)
+            Next
+            If dbl.Count >= intCount Then rows.Add(dbl.ToArray())
+        Next
+        Return rows
+    End Function
+
+    Private Shared ReadOnly strPdfDir As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+
+    Public Shared Function PdfCount() As Integer
+        Return If(Directory.Exists(strPdfDir), Directory.GetFiles(strPdfDir, "*.pdf").Length, 0)
+    End Function
+
+    ' cups-pdf writes the job a moment after it is sent.
+    Public Shared Sub WaitForPdf(ByVal intBefore As Integer)
+        For intTry = 1 To 100
+            If PdfCount() > intBefore Then Exit Sub
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.True(PdfCount() > intBefore, "no PDF in " & strPdfDir)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             frm.Close()
