@@ -34,6 +34,21 @@ Public MustInherit Class FormTest
         Return frm
     End Function
 
+    ' Form1's opt2, the header, Next (file entry) and Browse For Input File.
+    Public Shared Function OpenForm6(ByVal strFile As String, ByVal strFirst As String) As Form6
+        App.Forms.Form1.Show()
+        App.Forms.Form1.opt2.PerformClick()
+        Dim frm As Form6 = App.Forms.Form6
+        frm.txtZ1.Text = "SEC-2"
+        frm.txtZ2.Text = "R3"
+        frm.txtK9.Text = strFirst
+        Dialogs.Answer("Yes")
+        frm.btnNext1.PerformClick()
+        Dialogs.Answer(DataFile(strFile))
+        frm.btnFI.PerformClick()
+        Return frm
+    End Function
+
     ' The versines of a data file, one a line.
     Public Shared Function Versines(ByVal strFile As String) As Single()
         If Not File.Exists(strFile) Then strFile = DataFile(strFile)
