@@ -241,10 +241,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub PrintPageSendsTheFormToThePrinter()
         Dim frm As Form2 = ComputeCircular()
-        Dim intBefore As Integer = PdfCount()
-        Dialogs.Answer("Print")
-        frm.PrintButton.PerformClick()
-        WaitForPdf(intBefore)
+        PrintPage(frm, frm.PrintButton)
     End Sub
 
     <Fact>

@@ -138,10 +138,7 @@ Public Class Form4Tests
     <Fact>
     Public Sub PrintPageSendsTheFormToThePrinter()
         Dim frm As Form4 = Compute()
-        Dim intBefore As Integer = PdfCount()
-        Dialogs.Answer("Print")
-        frm.btnPrint.PerformClick()
-        WaitForPdf(intBefore)
+        PrintPage(frm, frm.btnPrint)
     End Sub
 
     <Fact>

@@ -168,10 +168,7 @@ Public Class Form6Tests
     <Fact>
     Public Sub PrintPageSendsTheFormToThePrinter()
         Dim frm As Form6 = Compute("13")
-        Dim intBefore As Integer = PdfCount()
-        Dialogs.Answer("Print")
-        frm.btnPrint.PerformClick()
-        WaitForPdf(intBefore)
+        PrintPage(frm, frm.btnPrint)
     End Sub
 
     <Fact>

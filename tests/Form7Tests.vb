@@ -59,10 +59,7 @@ Public Class Form7Tests
     <Fact>
     Public Sub ResetPrintAndClose()
         Dim frm As Form7 = Compute("A", "200", "R", "100", "F", "100")
-        Dim intBefore As Integer = PdfCount()
-        Dialogs.Answer("Print")
-        frm.btnPrint.PerformClick()
-        WaitForPdf(intBefore)
+        PrintPage(frm, frm.btnPrint)
         frm.btnReset.PerformClick()
         Assert.False(frm.Grid1.Visible)
         Assert.Equal("", frm.txtRadius.Text)

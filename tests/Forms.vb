@@ -72,12 +72,17 @@ Public MustInherit Class FormTest
 
     Private Shared ReadOnly strPdfDir As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
 
-    Public Shared Function PdfCount() As Integer
+    Private Shared Function PdfCount() As Integer
         Return If(Directory.Exists(strPdfDir), Directory.GetFiles(strPdfDir, "*.pdf").Length, 0)
     End Function
 
-    ' cups-pdf writes the job a moment after it is sent.
-    Public Shared Sub WaitForPdf(ByVal intBefore As Integer)
+    ' Print Page answered with Print; cups-pdf writes the job a moment after it is sent. The
+    ' form is moved on screen first, as the capture copies the screen under it.
+    Public Shared Sub PrintPage(ByVal frm As Form, ByVal btnPrint As Button)
+        frm.Location = Point.Empty
+        Dim intBefore As Integer = PdfCount()
+        Dialogs.Answer("Print")
+        btnPrint.PerformClick()
         For intTry = 1 To 100
             If PdfCount() > intBefore Then Exit Sub
             Threading.Thread.Sleep(200)
