@@ -824,12 +824,12 @@ Case4:
         ' Unchecking hides and clears every obligatory point and slew entry.
         If Not Chk1.Checked Then
             txtO.Text = ""
-            intOB = 0
-            btnGO_Click(btnGO, EventArgs.Empty)
             lblOB.Visible = False
             txtSL.Visible = False
-            txtOB1.Text = "" : txtOB2.Text = "" : txtOB3.Text = "" : txtOB4.Text = "" : txtOB5.Text = ""
-            txtSL1.Text = "" : txtSL2.Text = "" : txtSL3.Text = "" : txtSL4.Text = "" : txtSL5.Text = ""
+            For Each txtBox As TextBox In {txtOB1, txtOB2, txtOB3, txtOB4, txtOB5, txtSL1, txtSL2, txtSL3, txtSL4, txtSL5}
+                txtBox.Visible = False
+                txtBox.Text = ""
+            Next
         End If
     End Sub
 
