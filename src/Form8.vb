@@ -18,21 +18,14 @@ Public Class Form8
     ''' </summary>
     Private Sub Show_Slews(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt1.Click, opt2.Click, MyBase.Activated
         If opt1.Checked = False And opt2.Checked = False Then Exit Sub
-        If Form1.opt1.Checked Then
-            strZ1 = Form2.strZ1
-            strZ2 = Form2.strZ2
-            strMethod = Form2.strMethod
-            intK = Form2.intK
-            intK9 = Form2.intK9
-            Array.Copy(Form2.sngS, sngS, intK + 2)
-        Else
-            strZ1 = Form6.strZ1
-            strZ2 = Form6.strZ2
-            strMethod = Form6.strMethod
-            intK = Form6.intK
-            intK9 = Form6.intK9
-            Array.Copy(Form6.sngS, sngS, intK + 2)
-        End If
+        ' Form2 and Form6 expose the same public fields after a compute.
+        Dim frmSource As Object = If(Form1.opt1.Checked, CObj(Form2), Form6)
+        strZ1 = frmSource.strZ1
+        strZ2 = frmSource.strZ2
+        strMethod = frmSource.strMethod
+        intK = frmSource.intK
+        intK9 = frmSource.intK9
+        Array.Copy(frmSource.sngS, sngS, intK + 2)
         txtZ1.Text = strZ1
         txtZ2.Text = strZ2
         If opt1.Checked Then intD = 12 Else intD = 13

@@ -9,16 +9,12 @@ Public Class Form2Tests
         Return frm
     End Function
 
-    ' String lining: each proposed versine differs from the existing one by half the second
-    ' difference of the slews, and the slew is back to 0 at the last station.
+    ' The slews are back to 0 at the last station and match the proposed versines.
     Private Shared Sub AssertSlewsMatchVersines(ByVal frm As Form2, ByVal strFile As String)
         Dim sngV() As Single = Versines(strFile)
         Assert.Equal(sngV.Length, frm.intK)
         Assert.Equal(0!, frm.sngS(frm.intK))
-        For i = 2 To frm.intK
-            Dim sngDiff As Single = (frm.sngS(i + 1) - 2 * frm.sngS(i) + frm.sngS(i - 1)) / 2
-            Assert.Equal(sngV(i - 1) - sngDiff, frm.sngV1(i), 3)
-        Next
+        AssertStringLining(sngV, frm.sngV1.Skip(1).ToArray(), frm.sngS.Skip(1).Take(frm.intK + 1).ToArray())
     End Sub
 
     <Fact>

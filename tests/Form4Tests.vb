@@ -20,8 +20,7 @@ Public Class Form4Tests
     ' Station, V(E), V(P) and slew from the results grid.
     Private Shared Function Results(ByVal frm As Form4) As List(Of Single())
         frm.btnGR1.PerformClick()
-        Return frm.Grid1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso r.Cells(0).Value IsNot Nothing) _
-            .Select(Function(r) Enumerable.Range(0, 4).Select(Function(c) CSng(r.Cells(c).Value)).ToArray()).ToList()
+        Return GridRows(frm.Grid1)
     End Function
 
     <Fact>
@@ -52,10 +51,8 @@ Public Class Form4Tests
         Assert.Equal(22, rows.Count)
         Assert.Equal(0!, rows(0)(3))
         Assert.Equal(0!, rows(21)(3))
-        For i = 1 To 20
-            Assert.False(Single.IsNaN(rows(i)(3)))
-            Assert.Equal(rows(i)(1) - (rows(i + 1)(3) - 2 * rows(i)(3) + rows(i - 1)(3)) / 2, rows(i)(2), 3)
-        Next
+        Assert.DoesNotContain(rows, Function(r) Single.IsNaN(r(3)))
+        AssertStringLining(rows.Select(Function(r) r(1)).ToList(), rows.Select(Function(r) r(2)).ToList(), rows.Select(Function(r) r(3)).ToList())
     End Sub
 
     <Fact>

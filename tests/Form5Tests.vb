@@ -19,13 +19,6 @@ Public Class Form5Tests
         Return frm
     End Function
 
-    ' Station, V(E), V(P) and slew of each row, and the slews back to 0 where the correction ends.
-    Private Shared Function Rows(ByVal grd As DataGridView) As List(Of Single())
-        Dim lst = grd.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso r.Cells(0).Value IsNot Nothing) _
-            .Select(Function(r) Enumerable.Range(0, 4).Select(Function(c) CSng(r.Cells(c).Value)).ToArray()).ToList()
-        Return lst
-    End Function
-
     <Fact>
     Public Sub ExVersinesShowOneRowAStation()
         Dim frm As Form5 = OpenForm5("1")
@@ -34,26 +27,20 @@ Public Class Form5Tests
         frm.btnVeHide.PerformClick()
         Assert.False(frm.Grid2.Visible)
         frm.btnVeShow.PerformClick()
-        Dim lst = Rows2(frm.Grid2)
+        Dim lst = GridRows(frm.Grid2)
         Assert.Equal(23, lst.Count)
-        Assert.Equal(23, lst.Last())
+        Assert.Equal(23.0!, lst.Last()(0))
     End Sub
-
-    Private Shared Function Rows2(ByVal grd As DataGridView) As List(Of Integer)
-        Return grd.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso r.Cells(0).Value IsNot Nothing).Select(Function(r) CInt(r.Cells(0).Value)).ToList()
-    End Function
 
     <Fact>
     Public Sub LeadingTransitionIsCorrectedUpToItsStation()
         Dim frm As Form5 = Compute(OpenForm5("1"), "10", "")
         Assert.Equal("37.85", frm.lblPV1.Text)
-        Dim lst = Rows(frm.Grid1)
+        Dim lst = GridRows(frm.Grid1)
         Assert.Equal(Enumerable.Range(1, 10).Select(Function(i) CSng(i)), lst.Select(Function(r) r(0)))
         Assert.Equal({9, 41, 33, -8}, lst(8))
         Assert.Equal(0!, lst(9)(3))
-        For i = 1 To 8
-            Assert.Equal(lst(i)(1) - (lst(i + 1)(3) - 2 * lst(i)(3) + lst(i - 1)(3)) / 2, lst(i)(2), 3)
-        Next
+        AssertStringLining(lst.Select(Function(r) r(1)).ToList(), lst.Select(Function(r) r(2)).ToList(), lst.Select(Function(r) r(3)).ToList())
         ' Show_Results sizes the grid for rows of 24 pixels, tall enough for Mono to draw the text.
         Assert.Equal(24, frm.Grid1.Rows(0).Height)
         Assert.False(frm.Grid3.Visible)
@@ -66,7 +53,7 @@ Public Class Form5Tests
         frm.txtL1.Text = "3"
         Compute(frm, "", "14")
         Assert.Equal("35.7", frm.lblPV2.Text)
-        Dim lst = Rows(frm.Grid3)
+        Dim lst = GridRows(frm.Grid3)
         Assert.Equal(Enumerable.Range(14, 10).Select(Function(i) CSng(i)), lst.Select(Function(r) r(0)))
         Assert.Equal({17, 28, 34, 18}, lst(3))
         Assert.Equal(0!, lst(0)(3))
@@ -78,9 +65,9 @@ Public Class Form5Tests
         Dim frm As Form5 = Compute(OpenForm5("10"), "19", "23")
         Assert.Equal("37.85", frm.lblPV1.Text)
         Assert.Equal("37.27", frm.lblPV2.Text)
-        Assert.Equal({10, 19}, {Rows(frm.Grid1).First()(0), Rows(frm.Grid1).Last()(0)})
-        Assert.Equal({23, 32}, {Rows(frm.Grid3).First()(0), Rows(frm.Grid3).Last()(0)})
-        Assert.Equal({18, 41, 33, -8}, Rows(frm.Grid1)(8))
+        Assert.Equal({10, 19}, {GridRows(frm.Grid1).First()(0), GridRows(frm.Grid1).Last()(0)})
+        Assert.Equal({23, 32}, {GridRows(frm.Grid3).First()(0), GridRows(frm.Grid3).Last()(0)})
+        Assert.Equal({18, 41, 33, -8}, GridRows(frm.Grid1)(8))
     End Sub
 
     <Fact>
@@ -123,7 +110,7 @@ Public Class Form5Tests
         frm.btnReset.PerformClick()
         Assert.False(frm.Grid1.Visible)
         Assert.False(frm.Chk1.Checked)
-        Assert.Empty(Rows(frm.Grid1))
+        Assert.Empty(GridRows(frm.Grid1))
         frm.btnClose.PerformClick()
         Assert.False(frm.Visible)
         Assert.False(App.Forms.Form2.opt5.Checked)

@@ -21,12 +21,10 @@ Public Class Form6Tests
         Return frm
     End Function
 
+    ' The slews are back to 0 at the last station and match the proposed versines.
     Private Shared Sub AssertSlewsMatchVersines(ByVal frm As Form6)
-        Dim sngV() As Single = Versines("reverse.txt")
         Assert.Equal(0!, frm.sngS(frm.intK))
-        For i = 2 To frm.intK
-            Assert.Equal(sngV(i - 1) - (frm.sngS(i + 1) - 2 * frm.sngS(i) + frm.sngS(i - 1)) / 2, frm.sngV1(i), 3)
-        Next
+        AssertStringLining(Versines("reverse.txt"), frm.sngV1.Skip(1).ToArray(), frm.sngS.Skip(1).Take(frm.intK + 1).ToArray())
     End Sub
 
     <Fact>

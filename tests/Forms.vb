@@ -55,6 +55,20 @@ Public MustInherit Class FormTest
         Return File.ReadAllLines(strFile).Where(Function(s) s.Trim() <> "").Select(Function(s) CSng(Val(s))).ToArray()
     End Function
 
+    ' String lining: the proposed versine at each station differs from the existing one by half
+    ' the second difference of the slews about it. Lists from the first station, 0-based.
+    Public Shared Sub AssertStringLining(ByVal sngV As IList(Of Single), ByVal sngV1 As IList(Of Single), ByVal sngS As IList(Of Single))
+        For i = 1 To sngS.Count - 2
+            Assert.Equal(sngV(i) - (sngS(i + 1) - 2 * sngS(i) + sngS(i - 1)) / 2, sngV1(i), 3)
+        Next
+    End Sub
+
+    ' The values of each filled row of a grid, column by column.
+    Public Shared Function GridRows(ByVal grd As DataGridView) As List(Of Single())
+        Return grd.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso r.Cells(0).Value IsNot Nothing) _
+            .Select(Function(r) Enumerable.Range(0, grd.ColumnCount).Select(Function(c) CSng(r.Cells(c).Value)).ToArray()).ToList()
+    End Function
+
     ' The lines of a written file that start with at least intCount numbers: those numbers.
     Public Shared Function NumberRows(ByVal strFile As String, ByVal intCount As Integer) As List(Of Double())
         Dim rows As New List(Of Double())
