@@ -101,9 +101,10 @@ Partial Public Class Form2
             sngS(intI) = -1 * sngS(intI)
             sngSS(intI) = 0.5 * Int(sngS(intI) + 0.5)
         Next intI
-        ' The last station is forced to zero slew.
+        ' The last station is forced to zero slew, and the track beyond it is not slewed.
         sngSS(intK) = 0
         sngS(intK) = 0
+        sngFS(intK) = 0
         For intI = 1 To intK - 1
             sngFS(intI) = sngSS(intI + 1) - sngSS(intI)
         Next intI
@@ -313,8 +314,9 @@ line2:
             If sngNum > 40 Then sngVd = Int((0.25 * sngAverage) + 0.5) Else sngVd = 40
         End If
         intS4 = 0
+        ' The last step is to the track beyond the last station, whose versine is 0.
+        sngV(intK + 1) = 0
         For intI = 1 To intK
-            ' This reads sngV(intK+1), so the array must extend one past intK.
             sngDiffvar(intI) = sngV(intI + 1) - sngV(intI)
             If Math.Abs(sngDiffvar(intI)) > sngVd Then intS4 = intS4 + 1
         Next intI

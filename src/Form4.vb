@@ -376,9 +376,10 @@ Public Class Form4
             sngS(intI) = -1 * (sngS(intI))
             sngSS(intI) = 0.5 * (Int(sngS(intI) + 0.5))
         Next intI
-        ' The last station is pinned to zero slew.
+        ' The last station is pinned to zero slew, and the track beyond it is not slewed.
         sngSS(intK) = 0
         sngS(intK) = 0
+        sngFS(intK) = 0
         For intI = 1 To intK - 1
             sngFS(intI) = sngSS(intI + 1) - sngSS(intI)
         Next intI

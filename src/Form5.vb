@@ -241,6 +241,7 @@ Public Class Form5
         ' range.
         sngSS(intK1) = 0
         sngSl(intK1) = 0
+        sngFS(intK1) = 0
         For intI = 1 To intK1 - 1
             sngFS(intI) = sngSS(intI + 1) - sngSS(intI)
         Next intI
@@ -327,6 +328,7 @@ Public Class Form5
             Grid1.Height = 35 + (intK11 * 24 - 12)
             intK9 = Val(txtK9.Text)
             intK9 = 1 - intK9
+            Grid1.RowCount = 1
             For intI = 1 To intK11
                 Grid1.Rows.Add(intI - intK9, sngV(intI), sngV11(intI), sngSl1(intI))
             Next
@@ -337,6 +339,7 @@ Public Class Form5
             Grid3.Height = 35 + (intK12 * 24 - 12)
             intK9 = Val(txtK9.Text)
             intK9 = 1 - intK9
+            Grid3.RowCount = 1
             For intI = 1 To intK12
                 ' Row labels start at intK21. Adding intK9 maps a station number back to its array
                 ' index.

@@ -469,6 +469,7 @@ ERASE_TAB:
         Next
         sngSS(intK) = 0
         sngS(intK) = 0
+        sngFS(intK) = 0
         ' Proposed versines are rebuilt from the second differences of the rounded half-slews, so
         ' the printed versines and slews stay consistent. This overwrites the versines set by
         ' Oblig_pts.
@@ -908,6 +909,8 @@ OFDERR:
         End If
     End Sub
     Public Sub Max_min_slews()
+        intStn1 = 0
+        intStn2 = 0
         sngSMAX = sngS(1)
         sngSMIN = sngS(1)
         For intI = 2 To intK

@@ -252,6 +252,30 @@ Public Class Form2Tests
         Assert.False(frm.Visible)
     End Sub
 
+    ' After Reset a shorter curve gives what a fresh form gives, though a longer curve came first.
+    <Fact>
+    Public Sub ShorterCurveAfterResetGivesAFreshFormsResults()
+        Dim frm As Form2 = Nothing
+        Dim CheckAndCompute = Sub(strFile As String)
+                                  frm = OpenForm2(strFile, "1", "4")
+                                  Dialogs.Answer("100", "OK")
+                                  frm.btnNeed.PerformClick()
+                                  frm.Opt1.PerformClick()
+                                  frm.btnCompute.PerformClick()
+                              End Sub
+        CheckAndCompute("redesign.txt")
+        Dim strFresh As String = frm.txtNum.Text
+        frm.btnGR1.PerformClick()
+        Dim lstFresh = GridRows(frm.Grid1)
+        Dispose()
+        CheckAndCompute("long.txt")
+        frm.btnReset.PerformClick()
+        CheckAndCompute("redesign.txt")
+        Assert.Equal(strFresh, frm.txtNum.Text)
+        frm.btnGR1.PerformClick()
+        Assert.Equal(lstFresh, GridRows(frm.Grid1))
+    End Sub
+
     <Fact>
     Public Sub ComputeWithoutSectionComputesNothing()
         Dim frm As Form2 = OpenForm2("curve1.txt", "1", "4")

@@ -55,6 +55,20 @@ Public Class Form4Tests
         AssertStringLining(rows.Select(Function(r) r(1)).ToList(), rows.Select(Function(r) r(2)).ToList(), rows.Select(Function(r) r(3)).ToList())
     End Sub
 
+    ' After Reset a shorter curve gives what a fresh form gives, though a longer curve came first.
+    <Fact>
+    Public Sub ShorterCurveAfterResetGivesAFreshFormsResults()
+        Dim lstFresh = Results(Compute())
+        Dispose()
+        Dim frm As Form4 = OpenForm4()
+        Dialogs.Answer(DataFile("long.txt"))
+        frm.btnFI.PerformClick()
+        Compute(frm).btnReset.PerformClick()
+        Dialogs.Answer(DataFile("redesign.txt"))
+        frm.btnFI.PerformClick()
+        Assert.Equal(lstFresh, Results(Compute(frm)))
+    End Sub
+
     <Fact>
     Public Sub ComputeWithoutTransitionLengthComputesNothing()
         Dim frm As Form4 = OpenForm4()

@@ -70,6 +70,22 @@ Public Class Form5Tests
         Assert.Equal({18, 41, 33, -8}, GridRows(frm.Grid1)(8))
     End Sub
 
+    ' Ticking or unticking an end after a Compute computes again: each end's rows once, as it gives
+    ' alone.
+    <Fact>
+    Public Sub OtherEndTickedGivesEachEndAsAlone()
+        Dim frm As Form5 = Compute(OpenForm5("1"), "", "16")
+        Dim lstTrailing = GridRows(frm.Grid3)
+        frm.Chk1.Checked = True
+        frm.txtK20.Text = "12"
+        frm.btnCompute.PerformClick()
+        Assert.Equal(lstTrailing, GridRows(frm.Grid3))
+        Dim lstLeading = GridRows(frm.Grid1)
+        frm.Chk2.Checked = False
+        frm.btnCompute.PerformClick()
+        Assert.Equal(lstLeading, GridRows(frm.Grid1))
+    End Sub
+
     <Fact>
     Public Sub ComputeRefusesWhatCannotBeCorrected()
         Dim frm As Form5 = OpenForm5("10")
