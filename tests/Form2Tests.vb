@@ -252,25 +252,26 @@ Public Class Form2Tests
         Assert.False(frm.Visible)
     End Sub
 
+    ' Check Need at 100 km/h, then a true circular Compute, from the first station 1, transition 4.
+    Private Shared Function CheckAndCompute(ByVal strFile As String) As Form2
+        Dim frm As Form2 = OpenForm2(strFile, "1", "4")
+        Dialogs.Answer("100", "OK")
+        frm.btnNeed.PerformClick()
+        frm.Opt1.PerformClick()
+        frm.btnCompute.PerformClick()
+        Return frm
+    End Function
+
     ' After Reset a shorter curve gives what a fresh form gives, though a longer curve came first.
     <Fact>
     Public Sub ShorterCurveAfterResetGivesAFreshFormsResults()
-        Dim frm As Form2 = Nothing
-        Dim CheckAndCompute = Sub(strFile As String)
-                                  frm = OpenForm2(strFile, "1", "4")
-                                  Dialogs.Answer("100", "OK")
-                                  frm.btnNeed.PerformClick()
-                                  frm.Opt1.PerformClick()
-                                  frm.btnCompute.PerformClick()
-                              End Sub
-        CheckAndCompute("redesign.txt")
+        Dim frm As Form2 = CheckAndCompute("redesign.txt")
         Dim strFresh As String = frm.txtNum.Text
         frm.btnGR1.PerformClick()
         Dim lstFresh = GridRows(frm.Grid1)
         Dispose()
-        CheckAndCompute("long.txt")
-        frm.btnReset.PerformClick()
-        CheckAndCompute("redesign.txt")
+        CheckAndCompute("long.txt").btnReset.PerformClick()
+        frm = CheckAndCompute("redesign.txt")
         Assert.Equal(strFresh, frm.txtNum.Text)
         frm.btnGR1.PerformClick()
         Assert.Equal(lstFresh, GridRows(frm.Grid1))
