@@ -277,6 +277,8 @@ Partial Public Class Form2
         btnShow.Enabled = True
         btnShow1.Enabled = True
         btnGR1.Enabled = True
+        btnGR1.Visible = True
+        btnGR2.Visible = False
         btnFI1.Enabled = True
         btnNeed.Enabled = False
         btnCompute.Enabled = False

@@ -270,9 +270,12 @@ Public Class Form2Tests
         frm.btnGR1.PerformClick()
         Dim lstFresh = GridRows(frm.Grid1)
         Dispose()
-        CheckAndCompute("long.txt").btnReset.PerformClick()
+        frm = CheckAndCompute("long.txt")
+        frm.btnGR1.PerformClick()
+        frm.btnReset.PerformClick()
         frm = CheckAndCompute("redesign.txt")
         Assert.Equal(strFresh, frm.txtNum.Text)
+        Assert.True(frm.btnGR1.Visible)
         frm.btnGR1.PerformClick()
         Assert.Equal(lstFresh, GridRows(frm.Grid1))
     End Sub
