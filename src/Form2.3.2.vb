@@ -205,9 +205,9 @@ Partial Public Class Form2
             txtNB.Text = 5
         End If
         lblN1.Visible = True
-        ' One segment is refused with a message, and the boxes, results and grid are left
-        ' untouched.
-        If intNB = 1 Then
+        ' Fewer than two segments are refused with a message, and the boxes, results and grid are
+        ' left untouched.
+        If intNB < 2 Then
             MsgBox("Least number of segments should be 2", _
              , "Incraese number of Segments")
 
@@ -293,8 +293,8 @@ Partial Public Class Form2
 
 
     Private Sub txtNB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNB.KeyPress
-        ' The key is dropped unless IsNumeric accepts that single character.
-        If Not (IsNumeric(e.KeyChar)) Then
+        ' The key is dropped unless IsNumeric accepts that single character or it is a control key.
+        If Not (IsNumeric(e.KeyChar) Or Char.IsControl(e.KeyChar)) Then
             e.Handled = True
             Dim a As MsgBoxStyle = MsgBoxStyle.OkCancel
             MsgBox(" Number of Segments has to be a positive integer", a, "Re-enter the Number of Segments")
@@ -305,7 +305,7 @@ Partial Public Class Form2
 
     Private Sub txtO_KeyPress(ByVal sender As System.Object, _
                              ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtO.KeyPress
-        If Not (IsNumeric(e.KeyChar)) Then
+        If Not (IsNumeric(e.KeyChar) Or Char.IsControl(e.KeyChar)) Then
             e.Handled = True
             Dim a As MsgBoxStyle = MsgBoxStyle.OkCancel
             MsgBox(" Number of Obligatory Points has to be a Positive integer", a, "Re-enter the Number of Obligatory Points")
