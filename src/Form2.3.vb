@@ -377,12 +377,13 @@ Partial Public Class Form2
             For intI = 1 To intK
                 sngCC = sngCC + sngV1(intI)
             Next
-            sngCC = Math.Abs(sngCC - sngSM)
-            ' sngPV is rescaled from the trapezoid area, half the sum of sngL2 and (sngK12 -
-            ' sngK11) times the height. The loop ends once the sum of the pass just built is
-            ' within 0.1 of sngSM. sngP and sngQ are not recomputed, so only the constant stretch
-            ' follows the new sngPV.
-            sngPV = 2 * sngSM / (sngL2 + (sngK12 - sngK11))
+            sngCC = sngCC - sngSM
+            ' sngPV is shifted by the excess of the sum over sngSM, shared among the stations
+            ' from intK15+1 to intK17-1, whose versines all move with sngPV. The loop ends once
+            ' the sum of the pass just built is within 0.1 of sngSM. sngP and sngQ are not
+            ' recomputed, so only the constant stretch and the trailing ramp follow the new sngPV.
+            sngPV = sngPV - sngCC / (intK17 - 1 - intK15)
+            sngCC = Math.Abs(sngCC)
         Loop
     End Sub
 
