@@ -452,10 +452,10 @@ Partial Public Class Form2
 
             sng1 = Abs(sngX - sngSM)
 
-            ' Sets the profile's area equal to sngSM, since the area is sngPV times (sngL2 +
-            ' circular length) / 2. For example, sngSM 1000, sngL2 30 and circular length 10 give
-            ' sngPV 50. The loop ends when the summed versines are within 0.1 of sngSM.
-            sngPV = (2 * sngSM) / (sngL2 + (sngK12 - sngK11))
+            ' Moves sngPV by the gap between sngSM and the summed versines, divided by (sngL2 +
+            ' circular length) / 2, the area per unit of sngPV. The loop ends when the summed
+            ' versines are within 0.1 of sngSM.
+            sngPV = sngPV + (2 * (sngSM - sngX)) / (sngL2 + (sngK12 - sngK11))
 
         Loop
 
@@ -520,7 +520,7 @@ Partial Public Class Form2
             sngA(intI) = sngV1(intI) - sngV(intI)
         Next
 
-        sngS(intI) = 0 : sngS1 = 0 : sngH1 = 0
+        sngS(1) = 0 : sngS(intI) = 0 : sngS1 = 0 : sngH1 = 0
 
         For intI = 2 To intK
             sngS1 = sngS1 + sngA(intI - 1)
