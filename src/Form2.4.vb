@@ -292,7 +292,8 @@ line2:
         Dim sngDiffvar(300) As Single
         'Its Purpose is to check wether any realignment is necessary at all in the Given curve.
         strP40 = InputBox("give the Sectional Speed in km/hr", "Select Speed !", 100)
-        ' Cancel or non-numeric input makes CInt throw.
+        ' Cancel or non-numeric input ends the check.
+        If Not IsNumeric(strP40) Then FileClose() : Exit Sub
         intP50 = CInt(strP40)
         sngSum = 0
         For intI = intK15 To intK16
@@ -450,7 +451,7 @@ line2:
         Next intI
         sngM = (2 * sngVb(intNB - 1)) - (2 * sngSM * (intN1(intNB - 1) - sngC))
         sngS9 = sngSM - sngM8
-        sngPRV(intNB) = (sngM - Math.Sqrt((sngM ^ 2) - (sngS9 ^ 2) * ((intL ^ 2) - 4) / 3)) / (((intL ^ 2) - 4) / 6)
+        sngPRV(intNB) = (sngM - Math.Sqrt((sngM ^ 2) - (sngS9 ^ 2) * ((intL1 ^ 2) - 4) / 3)) / (((intL1 ^ 2) - 4) / 6)
 
         sngQ = sngPRV(intNB) / intL1
 
@@ -521,6 +522,7 @@ line2:
                 For intI = 2 To intK - 1
                     sngV1(intI) = sngV1(intI) - sngAjustn
                 Next intI
+                sngDiff = sngDiff - sngAjustn * (intK - 2)
             Loop
 
             Call slews()
