@@ -177,6 +177,7 @@ Partial Public Class Form2
     Private Sub check_Need()
         Dim sngIn(300) As Single, sngAVG As Single, sngpg As Single
         strP40 = InputBox("give the Sectional Speed in km/hr", "Select Speed !", 100)
+        If Not IsNumeric(strP40) Then FileClose() : Exit Sub
         intP50 = strP40
         sngAVG = 0
         For intI = intK15 To intK16
@@ -202,7 +203,7 @@ Partial Public Class Form2
 
         ' This local intN hides the form-level intN.
         Dim intN As Integer = 0
-        For intI = 1 To intK
+        For intI = 1 To intK - 1
             sngIn(intI) = sngV(intI + 1) - sngV(intI)
             If Math.Abs(sngIn(intI)) > sngTrmx Then intN = intN + 1
         Next intI
@@ -374,6 +375,7 @@ Partial Public Class Form2
                 For intI = 2 To (intK - 1)
                     sngV1(intI) = sngV1(intI) - sngAVGS
                 Next intI
+                sngSP = sngSP - sngAVGS * (intK - 2)
             Loop
             slews()
             Correcting_couple()
