@@ -9,7 +9,9 @@ Partial Public Class Form2
         opt2.Checked = False
         opt3.Checked = False
         opt4.Checked = False
+        opt5.Checked = False
         opt6.Checked = False
+        opt7.Checked = False
 
         Opt1.Visible = True
         opt2.Visible = True
@@ -179,6 +181,7 @@ Partial Public Class Form2
         'Gets the maximum admissible change of versine(sng Mx)
 
         strMx = InputBox("Give Maximum admissible Slew", "Restriced Slew Solution", "100")
+        If Not IsNumeric(strMx) Then Exit Sub
         sngMx = strMx
         intcount = 0
         '-------------------------------------------------------------------------------------------
@@ -244,12 +247,13 @@ Partial Public Class Form2
             Else
                 sngGreat = Abs(sngSMIN)
             End If
-            ' The warning shows only once, because intcount stops it repeating. The loop carries
-            ' on after the message.
+            ' The warning shows only once, because intcount stops it repeating. The loop ends
+            ' after the message.
             If intcount < 1 Then
                 If intNPasses > 10000 Then
                     intReply = MsgBox("The max Admissible slew not reached even after Ten thousand passes !", MsgBoxStyle.Exclamation, "Conluding after  hundred passes ")
                     intcount = intcount + 1
+                    Exit While
                 End If
             End If
 
@@ -304,7 +308,7 @@ Partial Public Class Form2
 
         'Print Form 1 Results
 
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strFI1 = SFD1.FileName
         '
         FileOpen(2, strFI1, OpenMode.Output)
@@ -322,7 +326,7 @@ Partial Public Class Form2
         '--------------------------------------------------------------------------------
         If intP(14) <> 6 Then
             ' Print form2 Results
-            SFD1.ShowDialog()
+            If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             strFI2 = SFD1.FileName
             '
             FileOpen(3, strFI2, OpenMode.Output)
@@ -439,8 +443,26 @@ Partial Public Class Form2
             ElseIf intA = 50 And intB = 50 Then
                 GoTo val00
             End If
+            If intA < 50 And intB < 50 Then
+                If intA = intB Then
+                    Print(2, Tab(intA), ".", Tab(50), "|")
+                ElseIf intA < intB Then
+                    Print(2, Tab(intA), "+", Tab(intB), "*", Tab(50), "|")
+                Else
+                    Print(2, Tab(intB), "*", Tab(intA), "+", Tab(50), "|")
+                End If
+                GoTo l1
+            End If
+            If intB < 50 Then
+                If intA = 50 Then
+                    Print(2, Tab(intB), "*", Tab(50), ".")
+                Else
+                    Print(2, Tab(intB), "*", Tab(50), "|", Tab(intA), "+")
+                End If
+                GoTo l1
+            End If
 
-' Cases not matched above fall through to here, such as both values below zero.
+' Cases with both values above zero come here.
 valx:
             ' if value 1== value 2
             If intA = intB Then ' Value 1 = value 2
@@ -532,16 +554,18 @@ l1:
         Dim intJ As Integer
 
 
-        strDE = InputBox("Give sleeper Density 1660/1540/1310 sleepers/km", "Sleeper Density ?", "1660")
-        '--------------------------------------
+        Do
+            strDE = InputBox("Give sleeper Density 1660/1540/1310 sleepers/km", "Sleeper Density ?", "1660")
+            '--------------------------------------
 
-        If strDE = "1660" Then
-            intDE = 17
-        ElseIf strDE = "1540" Then
-            intDE = 15
-        ElseIf strDE = "1310" Then
-            intDE = 13
-        End If
+            If strDE = "1660" Then
+                intDE = 17
+            ElseIf strDE = "1540" Then
+                intDE = 15
+            ElseIf strDE = "1310" Then
+                intDE = 13
+            End If
+        Loop While intDE = 0 And strDE <> ""
         '-------------------------------------
         For intI = 1 To intK
             ' Sleeper 1 takes the station slew itself.
@@ -620,20 +644,23 @@ l1:
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        ' Cancelling the dialog keeps the earlier printer settings, and printing still goes ahead.
-        PrintDocument1.Print()
+        ' Cancelling the dialog keeps the earlier printer settings and skips printing.
         '----------------------
 
     End Sub
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         ' This copies whatever is on screen over the form's bounds, including the border and any
         ' window covering it.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -740,6 +767,7 @@ l1:
     ''' Unlike opt5_Click, this handler also runs when opt5 is unchecked.
     ''' </summary>
     Private Sub opt5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt5.CheckedChanged
+        If Not opt5.Checked Then Exit Sub
         Opt1.Enabled = False
         opt2.Enabled = False
         opt3.Enabled = False
