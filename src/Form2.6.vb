@@ -94,6 +94,24 @@ chng_sca1:
 
             If intAA = 50 And intAB = 50 Then GoTo on_average
 compare_both:
+            If intAA < 50 And intAB < 50 Then
+                If intAA = intAB Then
+                    Print(2, TAB(intAA), ".", TAB(50), "|")
+                ElseIf intAA < intAB Then
+                    Print(2, TAB(intAA), "+", TAB(intAB), "*", TAB(50), "|")
+                Else
+                    Print(2, TAB(intAB), "*", TAB(intAA), "+", TAB(50), "|")
+                End If
+                GoTo set_of_exist
+            End If
+            If intAB < 50 Then
+                If intAA = 50 Then
+                    Print(2, TAB(intAB), "*", TAB(50), ".")
+                Else
+                    Print(2, TAB(intAB), "*", TAB(50), "|", TAB(intAA), "+")
+                End If
+                GoTo set_of_exist
+            End If
             If intAA = intAB Then GoTo coincide
 
             If intAA > intAB Then
@@ -239,16 +257,19 @@ set_of_exist:
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        PrintDocument1.Print()
 
     End Sub
     Private Sub CaptureScreen()
         Dim myGraphics As Sgraph = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Sgraph = Sgraph.FromImage(Memoryimage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
