@@ -31,6 +31,8 @@ Public Class Form3
 
         intK1 = Val(txtK.Text)
 
+        If intK1 < intK9 OrElse intK1 - intK9 >= intK Then MsgBox("Station number is outside the entered readings", MsgBoxStyle.Exclamation, "Invalid station number!") : Exit Sub
+
         sngV(intK1 + 1 - intK9) = Val(txtV.Text)
 
         ' Grid rows are 0-based, so station 42 with intK9 = 40 is grid row 2 but sngV(3).
@@ -82,9 +84,9 @@ Public Class Form3
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' Any error while saving closes this form without a message.
+        ' Any error while saving is reported and this form stays open.
         On Error GoTo L0
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         strFI = SFD1.FileName
 
@@ -114,7 +116,8 @@ Public Class Form3
         FileClose()
         Exit Sub
 L0:
-        Me.Close()
+        FileClose()
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "Save failed")
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
