@@ -35,10 +35,16 @@ Public Class Form3
         End If
 
         intK1 = Val(txtK.Text)
+        If intK1 < intK9 Or intK1 - intK9 >= UBound(sngV) Then
+            MsgBox("Station number is out of range", MsgBoxStyle.Exclamation, "Invalid station number!")
+            Exit Sub
+        End If
         ' Example: if the first station is 10, station 12 is in sngV(3) but in grid row 2, so only
         ' the array index gets +1.
         sngV(intK1 + 1 - intK9) = Val(txtV.Text)
-        Grid2.Item(1, intK1 - intK9).Value = Val(txtV.Text)
+        If intK1 - intK9 < intK Then
+            Grid2.Item(1, intK1 - intK9).Value = Val(txtV.Text)
+        End If
 
         txtV.Text = ""
         txtK.Focus()
@@ -80,7 +86,7 @@ Public Class Form3
 
     ''' <summary>
     ''' Only sngV(1) to sngV(intK) are written, one per line, so edits past the last entered station
-    ''' are not saved. Any error closes the form.
+    ''' are not saved. Any error is reported and the form stays open.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         On Error GoTo L0
@@ -118,11 +124,16 @@ Public Class Form3
 
         Exit Sub
 L0:
-        Me.Close()
+        FileClose()
+        MsgBox("The readings could not be saved: " & Err.Description, MsgBoxStyle.Exclamation, "Save failed!")
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
 
+        If intK >= UBound(sngV) Then
+            MsgBox("No more readings can be entered", MsgBoxStyle.Exclamation, "Reading limit reached!")
+            Exit Sub
+        End If
         sngV(intK + 1) = Val(txtV.Text)
 
         Grid2.Rows.Add(intK9 + intK, sngV(intK + 1))
