@@ -93,6 +93,10 @@ Public Class Form4
         strType = InputBox("Give Value of proposed Versine in mms", _
             "Want to redsign the Curve?")
         sngPV = Val(strType)
+        If sngPV = 0 Then
+            FileClose()
+            Exit Sub
+        End If
         strMethod = "Design as True Circular curve"
         Circular()
         If intP(1) = 1 Then
@@ -110,7 +114,10 @@ Public Class Form4
 
         Max_Min_Slews()
         Correcting_Couple()
-        If intPart = 1 Then Exit Sub
+        If intPart = 1 Then
+            FileClose()
+            Exit Sub
+        End If
         ' Order matters here. Oblig_Pts works on slews before Rounding flips their sign.
         ' Max_Min_Slews then runs again so the extremes shown are the rounded, flipped ones.
         If intOB > 0 Then Oblig_Pts()
@@ -313,7 +320,7 @@ Public Class Form4
         For intI = 1 To intK
             sngA(intI) = sngV1(intI) - sngV(intI)
         Next intI
-        sngS(intI) = 0
+        sngS(1) = 0
         sngS1 = 0
         sngH1 = 0
         For intI = 2 To intK
@@ -384,8 +391,8 @@ Public Class Form4
                 For intM1 = 1 To intM
                     sngV1(intK14 + 1 + (intM1 - 1)) = _
                         sngV1(intK14 + 1 + (intM1 - 1)) - sng2
-                    sngV1(intK17 + 2 * intM - (intM1 - 1)) = _
-                        sngV1(intK17 + 2 * intM - (intM1 - 1)) + sng2
+                    sngV1(intK14 + 1 + 2 * intM - (intM1 - 1)) = _
+                        sngV1(intK14 + 1 + 2 * intM - (intM1 - 1)) + sng2
 
                 Next intM1
                 Slews()
@@ -619,7 +626,7 @@ lb1:
 
     Private Sub btnFI1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFI1.Click
 
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strFI1 = SFD1.FileName
         FileOpen(2, strFI1, OpenMode.Output)
         Print_Results()
@@ -627,8 +634,8 @@ lb1:
         FileClose()
         strTamping = InputBox("Do You want Tamping Data?", _
               "Say Yes or No", "NO")
-        ' Any answer other than exactly "NO" writes tamping data, so "no" counts as yes.
-        If strTamping <> "NO" Then
+        ' An answer of "NO" in any case, or an empty answer, skips the tamping data.
+        If UCase(strTamping) <> "NO" AndAlso strTamping <> "" Then
             SFD1.ShowDialog()
             strFI2 = SFD1.FileName
             FileOpen(3, strFI2, OpenMode.Output)
@@ -729,8 +736,8 @@ lb1:
     End Sub
 
     Private Sub Print_Tamping()
-        ' Holds up to 200 stations and 20 sleeper positions.
-        Dim sngB(200, 20) As Single
+        ' Holds up to 300 stations and 20 sleeper positions.
+        Dim sngB(300, 20) As Single
 
         Dim strDensity As String
         Dim intIP As Integer, intIT As Integer
@@ -820,16 +827,19 @@ lb1:
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        PrintDocument1.Print()
     End Sub
 
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -880,8 +890,8 @@ lb1:
         If intB2 < 1 Then intB2 = 1
 
         ' The Y interval is 10·Int(x/200 + 0.5), with a minimum of 20. x is the largest versine on
-        ' Yes and the slew range otherwise. Example: 700 gives 40.
-        If intA1 <> 6 Then
+        ' No and the slew range otherwise. Example: 700 gives 40.
+        If intA1 = 6 Then
             intA2 = 10 * Int(sngSS1 / 200 + 0.5)
         Else : intA2 = 10 * Int(sng1 / 200 + 0.5)
         End If
