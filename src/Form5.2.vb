@@ -34,7 +34,7 @@ Public Class Form5
 
     Private Sub btnCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompute.Click
         ' Without this reset, prompt results from an earlier attempt would end every later run.
-        For intI = 1 To 6  ' Initialise Parameter Check to 0
+        For intI = 1 To 3  ' Initialise Parameter Check to 0
             intP(intI) = 0
         Next
         If Chk1.Checked = False And Chk2.Checked = False Then ' Give error messase if no transition is selected
@@ -65,7 +65,7 @@ Public Class Form5
             If intK11 < 1.5 * intL + intK9 Then ' Check added to ensure that second half of transition is available
                 intP(5) = MsgBox("Station number to which correction is required need be changed !", 0, "Proposed station number to which correction required does not ensure required transition length")
                 lblK30.Text = "Earliest Station Number to which Correction is required be changed to"
-                txtK30.Text = Int(1.5 * intL + intK9 + 0.5)
+                txtK30.Text = Int(1.5 * intL + 0.5)
                 lblK30.Visible = True
                 txtK30.Visible = True
                 Exit Sub
@@ -118,20 +118,20 @@ Public Class Form5
             If intK21 > (intK - (1.6 * intL1)) - intK9 - 0.5 Then
                 intP(6) = MsgBox("Station number from which correction is required need be changed !", 0, "Proposed station number from which correction required does not ensure required transition length")
                 lblK30.Text = "Last Station Number from which Correction is required be changed to"
-                txtK30.Text = Int(intK - (1.5 * intL1) - intK9 - 1.5)
+                txtK30.Text = Int(intK - (1.6 * intL1) - intK9 - 1.5)
                 lblK30.Visible = True
                 txtK30.Visible = True
                 Exit Sub
             End If
 
-            ' Count of indices from station intK21 up to intK, where intK21 + intK9 is that
-            ' station's index.
-            intK12 = intK - intK21 - intK9 + 1
+            ' Count of indices from station intK21 up to intK − 1, the last index read, where
+            ' intK21 + intK9 is that station's index.
+            intK12 = intK - intK21 - intK9
             intK1 = intK12
             ' The trailing end is mirrored so that Versines and Slews can work from the far end of
-            ' the curve. sngV2(1) takes sngV(intK), sngV2(2) takes sngV(intK − 1), and so on.
+            ' the curve. sngV2(1) takes sngV(intK − 1), sngV2(2) takes sngV(intK − 2), and so on.
             For intI = intK1 To 1 Step -1
-                sngV2(intI) = sngV(intK - intI + 1)
+                sngV2(intI) = sngV(intK - intI)
             Next
             Call Versines()
             Call Slews()
@@ -209,7 +209,7 @@ Public Class Form5
 
         If Math.Abs(sngS1 - sngS) > 0.01 Then
             If sngS1 <= sngS Then
-                sngCOR = (sngS1 - sngS) / (intK1 - 1)
+                sngCOR = (sngS - sngS1) / (intK1 - 1)
             Else
                 sngCOR = (sngS - sngS1) / (intK1 - 1)
             End If
@@ -255,6 +255,7 @@ Public Class Form5
         For intI = 1 To intK1 - 1
             sngFS(intI) = sngSS(intI + 1) - sngSS(intI)
         Next
+        sngFS(intK1) = 0
 
         ' A versine change is minus the second difference of the rounded half-slews. The proposed
         ' versines below are therefore rederived from the rounded slews, not taken from the ramp.
@@ -279,10 +280,12 @@ Public Class Form5
         strFI = txtFI.Text
         intK = 1
         FileOpen(1, strFI, OpenMode.Input) 'Open file for reading data
+        Try
 
         ' Values fill indices from 1 upward, so intK ends one past the last value read, and an
-        ' empty file leaves it at 1. sngV has indices up to 300, so a 301st value does not fit.
+        ' empty file leaves it at 1. sngV is enlarged when a value does not fit.
         Do Until EOF(1) ' Read until end of file
+            If intK > UBound(sngV) Then ReDim Preserve sngV(intK)
             Input(1, sngV(intK))
             intK = intK + 1
         Loop
@@ -291,7 +294,9 @@ Public Class Form5
         ' Leaves intK9 as the raw first station number. Every caller applies 1 − intK9 afterwards.
         intK9 = Val(txtK9.Text)
         intL = Val(txtL.Text)
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
 
@@ -302,7 +307,8 @@ Public Class Form5
         intK9 = Val(txtK9.Text)
         intK9 = 1 - intK9       ' To adjust for Station No 0 getting v = 0
         ' Row to display Station No and Versine V are added successively
-        For intI = 1 To intK
+        Grid2.Rows.Clear()
+        For intI = 1 To intK - 1
             Grid2.Rows.Add(intI - intK9, sngV(intI))
         Next
         btnVeShow.Enabled = False
@@ -356,6 +362,7 @@ Public Class Form5
             ' repeated calls never apply it twice.
             intK9 = Val(txtK9.Text)
             intK9 = 1 - intK9
+            Grid1.Rows.Clear()
             For intI = 1 To intK11
                 Grid1.Rows.Add(intI - intK9, sngV(intI), sngV11(intI), sngSl1(intI))
 
@@ -367,6 +374,7 @@ Public Class Form5
             Grid3.Height = 35 + (intK12 * 24 - 12)
             intK9 = Val(txtK9.Text)
             intK9 = 1 - intK9
+            Grid3.Rows.Clear()
             For intI = 1 To intK12
                 ' The mirrored results are read back from the end so that rows run in track order
                 ' from station intK21. With intK12 = 12, the first row shows sngV12(12) and the
@@ -394,11 +402,14 @@ Public Class Form5
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         ' This copies screen pixels at the window's position, so anything on top of the form at
         ' that moment is printed too.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
@@ -441,6 +452,9 @@ Public Class Form5
             Chart1.Top = 45 : Chart1.Left = 0
             If Chk2.Checked = False Then
                 Chart1.Width = 800 : Chart1.Height = 600
+                Chart1.Series("Ex Versines").Points.Clear()
+                Chart1.Series("Prop. Versines").Points.Clear()
+                Chart1.Series("Slews").Points.Clear()
             Else
                 Chart1.Width = 500 : Chart1.Height = 450
                 Chart1.Series("Ex Versines").Points.Clear()
@@ -461,6 +475,9 @@ Public Class Form5
             Chart2.Top = 45 : Chart2.Left = 0
             If Chk1.Checked = False Then
                 Chart2.Width = 800 : Chart2.Height = 600
+                Chart2.Series("Ex Versines").Points.Clear()
+                Chart2.Series("Prop. Versines").Points.Clear()
+                Chart2.Series("Slews").Points.Clear()
             Else
                 ' With both ends selected, the charts sit side by side, with Chart2 starting 600
                 ' pixels from the left.
