@@ -20,11 +20,11 @@ Partial Public Class Form6
         Draw_line()
         'Draw scale
         Dim floatmaxi As Single, intscale As Integer, int55to1 As Integer, int55to2 As Integer
-        ' The scale is chosen from the V(E) magnitudes only.
-        floatmaxi = Math.Abs(sngV(1))        'longest ve or vp
+        ' The scale is chosen from the V(E) and V(P) magnitudes.
+        floatmaxi = Math.Max(Math.Abs(sngV(1)), Math.Abs(sngV1(1)))        'longest ve or vp
         For intI = 2 To intK
-            If floatmaxi > Math.Abs(sngV(intI)) Then Continue For
-            floatmaxi = Math.Abs(sngV(intI))        'longest ve or vp
+            If floatmaxi > Math.Max(Math.Abs(sngV(intI)), Math.Abs(sngV1(intI))) Then Continue For
+            floatmaxi = Math.Max(Math.Abs(sngV(intI)), Math.Abs(sngV1(intI)))        'longest ve or vp
         Next
         If floatmaxi <= 50 Then
             intscale = 4        'scale 1 = 4 mm
@@ -92,6 +92,10 @@ Partial Public Class Form6
             intnochords = 15
         ElseIf strDen = "1310" Then
             intnochords = 13
+        Else
+            MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
+            FileClose()
+            Exit Sub
         End If
         For intI = 1 To intK
             sngV(intI, 1) = sngS(intI)
@@ -185,6 +189,7 @@ Partial Public Class Form6
         End If
         For intI = 1 To intOB
             intObStn = intO(intI)
+            If intObStn < 7 Or intObStn + 7 > UBound(sngS) Then Continue For
             'this is the section to adjust the slews to the exact position
             If sngS(intObStn) * sngO1(intI) < 0 Then Continue For
             If sngS(intObStn) * sngO1(intI) > 0 Then
@@ -256,7 +261,7 @@ Partial Public Class Form6
     Private Sub btnFI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' If the file dialog fails, the method ends and the text boxes are left unchanged.
         On Error GoTo L0
-        OFD1.ShowDialog()
+        If OFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         txtFI.Text = OFD1.FileName
         txtL1.Focus()
         Exit Sub
@@ -275,6 +280,7 @@ L0:
     End Sub
     Public Sub Max_min_slews()
         sngSMAX = sngS(1) : sngSMIN = sngS(1)
+        intStn1 = 1 - intK9 : intStn2 = 1 - intK9
         For intI = 2 To intK
             If sngSMAX < sngS(intI) Then
                 sngSMAX = sngS(intI) : intStn1 = intI - intK9
@@ -311,18 +317,22 @@ L0:
         ' the image.
         CaptureScreen()
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
-        If PDG1.ShowDialog() = Windows.Forms.DialogResult.OK Then PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+        If PDG1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        PrintDocument1.PrinterSettings = PDG1.PrinterSettings
         PrintDocument1.Print()
     End Sub
     Private Sub CaptureScreen()
         Dim grUser As Graphics, rectScreen As System.Drawing.Size, grImage As Graphics
         grUser = Me.CreateGraphics
         rectScreen = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(rectScreen.Width, rectScreen.Height, grUser)
+        grUser.Dispose()
         grImage = Graphics.FromImage(Memoryimage)
         ' This copies whatever is on screen over the form's area, so any window lying over the
         ' form is captured too.
         grImage.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, rectScreen)
+        grImage.Dispose()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         e.Graphics.DrawImage(Memoryimage, 0, 0)
