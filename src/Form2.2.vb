@@ -168,9 +168,8 @@ Partial Public Class Form2
             txtNB.Text = 5
         End If
         lblN1.Visible = True
-        ' A count of 1 is refused with a message and nothing else changes. A count of 0 shows no
-        ' boxes but still clears the results below.
-        If intNB = 1 Then
+        ' A count below 2 is refused with a message and nothing else changes.
+        If intNB < 2 Then
             MsgBox("Least number of segments should be 2", _
             MsgBoxStyle.OkOnly, _
             "Incraese number of Segments")
@@ -287,10 +286,8 @@ Partial Public Class Form2
         ' Any error from here on jumps to L0 and leaves without a message. The options above are
         ' already enabled by that point.
         On Error GoTo L0
-        OFD1.ShowDialog()
-
-        ' The ShowDialog result is not read, so txtFI takes whatever FileName holds when the
-        ' dialog closes.
+        ' Cancel leaves txtFI as it was.
+        If OFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         txtFI.Text = OFD1.FileName
         txtL.Focus()
 

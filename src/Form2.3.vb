@@ -179,7 +179,7 @@ Partial Public Class Form2
         If opt2.Checked = True Then
             strMethod = "Solution by compounding method"
             intNB = txtNB.Text
-            If intNB = 1 Then
+            If intNB < 2 Then
                 MsgBox("Least number of segments should be 2", , "Incraese number of Segments")
                 Exit Sub
             End If
@@ -448,6 +448,7 @@ Partial Public Class Form2
             ' sngA holds proposed minus existing versine for each station.
             sngA(intI) = sngV1(intI) - sngV(intI)
         Next
+        sngS(1) = 0
         sngS(intI) = 0
         sngS1 = 0
         sngH1 = 0

@@ -169,7 +169,9 @@ Partial Public Class Form2
         opt2.Checked = False
         opt3.Checked = False
         opt4.Checked = False
+        opt5.Checked = False
         opt6.Checked = False
+        opt7.Checked = False
         Opt1.Visible = True
         opt2.Visible = True
         opt3.Visible = True
@@ -301,8 +303,9 @@ Partial Public Class Form2
         Dim intC, intQ, intR As Integer
         Dim sngA, sngV5, sngD As Single
         Dim strA As String
-        ' Cancelling returns an empty string, which CSng cannot convert.
         strA = InputBox("Give Maximum admissible Slew", "Restriced Slew Solution", "100")
+        ' Cancel or non-numeric input ends the method.
+        If Not IsNumeric(strA) Then Exit Sub
         sngA = CSng(strA)
         intC = 0
         For intI = 1 To intK
@@ -354,11 +357,12 @@ Partial Public Class Form2
             ' The loop stops once the larger of the absolute maximum and minimum slews reaches the
             ' admissible value.
             If Abs(sngSMAX) > Abs(sngSMIN) Then sngD = Abs(sngSMAX) Else sngD = Abs(sngSMIN)
-            ' intC limits the warning to one message. The loop still continues after it.
+            ' The loop ends after the warning.
             If intC < 1 Then
                 If intQ > 10000 Then
                     intR = MsgBox("The max Admissible slew not reached even after Ten thousand passes !", MsgBoxStyle.Exclamation, "Conluding after  hundred passes ")
                     intC = intC + 1
+                    Exit While
                 End If
             End If
         End While
@@ -391,7 +395,7 @@ Partial Public Class Form2
     End Sub
     Private Sub btnFI1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFI1.Click
         '-----Printing Resultys in the form of table-----
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strFI1 = SFD1.FileName
         ' Results go to file number 2. The tamping table below uses file number 3.
         FileOpen(2, strFI1, OpenMode.Output)
@@ -401,7 +405,7 @@ Partial Public Class Form2
         ' to a second chosen file.
         intP(14) = MsgBox("Click Yes if you want slews at 1.2/1.3 m interval and Tamping Data for 3 point _ Lining System  Click NO  if you want slews at alternate _ sleepers within the stations", MsgBoxStyle.YesNo, "Do you want Tamping Data?")
         If intP(14) <> vbYes Then
-            SFD1.ShowDialog()
+            If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             strFI2 = SFD1.FileName
             FileOpen(3, strFI2, OpenMode.Output)
             Call Print_Tamping()

@@ -171,19 +171,21 @@ set_of_exist:
         Dim intAA, intAB, intAC As Integer
         Dim intP0 As Integer
 
-        ' This caps intK at 200 and intP0 - 1 at 20.
-        Dim Sngtamp(200, 20) As Single
+        ' This caps intK at 300 and intP0 - 1 at 20.
+        Dim Sngtamp(300, 20) As Single
 
         Dim strDensity As String
         strDensity = InputBox("Give sleeper Density 1660/1540/1310 sleepers/km", "Sleeper Density ?", "1660")
-        ' Any other input leaves intP0 at 0, so the interpolation and sleeper columns are skipped
-        ' and only the slews at sleeper 1 are stored.
         If strDensity = "1660" Then
             intP0 = 17
         ElseIf strDensity = "1540" Then
             intP0 = 15
         ElseIf strDensity = "1310" Then
             intP0 = 13
+        Else
+            MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
+            FileClose()
+            Exit Sub
         End If
         For intI = 1 To intK
 
@@ -355,6 +357,7 @@ set_of_exist:
 
     End Sub
     Private Sub opt5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opt5.CheckedChanged
+        If Not opt5.Checked Then Exit Sub
         Opt1.Enabled = False
         opt2.Enabled = False
         opt3.Enabled = False

@@ -116,6 +116,13 @@ Public Class Form2Tests
         Assert.Equal("521", frm.txtTotslew.Text)
         Assert.Equal("Realigned by Averaging method", frm.lblN6.Text)
         AssertSlewsMatchVersines(frm, "curve1.txt")
+        ' A last station of 12 moves the averaged total by 8 mm, which one correction takes back.
+        Dispose()
+        frm = OpenForm2("endspike.txt", "1", "4")
+        frm.opt3.PerformClick()
+        Dialogs.Answer("No")
+        frm.btnCompute.PerformClick()
+        Assert.Equal("Realigned by Averaging method", frm.lblN6.Text)
     End Sub
 
     <Fact>
@@ -149,6 +156,14 @@ Public Class Form2Tests
         Assert.Equal("20", frm.txtAdmSlew.Text)
         Assert.Equal("Realigned by Restricted Slew method", frm.lblN6.Text)
         AssertSlewsMatchVersines(frm, "curve1.txt")
+        ' An admissible slew that is never reached ends after the warning.
+        Dispose()
+        frm = OpenForm2("curve1.txt", "1", "4")
+        frm.opt6.PerformClick()
+        Dialogs.Answer("1000", "OK")
+        frm.btnCompute.PerformClick()
+        Assert.Contains("not reached even after Ten thousand passes", Dialogs.Seen.Last())
+        Assert.Equal("Realigned by Restricted Slew method", frm.lblN6.Text)
     End Sub
 
     ' The largest step is at the end of the data, between the last two stations.

@@ -131,4 +131,15 @@ Public Class Form5Tests
         Assert.False(frm.Visible)
         Assert.False(App.Forms.Form2.opt5.Checked)
     End Sub
+
+    ' Form5 closed by its window, then Form2's Reset: picking opt5 again opens Form5 again.
+    <Fact>
+    Public Sub Form2ResetReleasesTheTransitionOption()
+        OpenForm5("1").Close()
+        Dim frm2 As Form2 = App.Forms.Form2
+        frm2.btnReset.PerformClick()
+        Dialogs.Answer("No")
+        frm2.opt5.PerformClick()
+        Assert.True(App.Forms.Form5.Visible)
+    End Sub
 End Class
