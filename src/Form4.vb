@@ -87,6 +87,8 @@ Public Class Form4
         Next intI
         strType = InputBox("Give Value of proposed Versine in mms", "Want to redsign the Curve?")
         sngPV = Val(strType)
+        ' Cancel, an empty or a zero answer ends the computation.
+        If sngPV = 0 Then FileClose() : Exit Sub
         strMethod = "Design as True Circular curve"
         Call Circular()
         If intP(1) = 1 Then
@@ -99,6 +101,7 @@ Public Class Form4
             Call Max_Min_Slews()
             Call Correcting_Couple()
             If intPart = 1 Then
+                FileClose()
                 Exit Sub
             End If
             If intOB > 0 Then
@@ -279,17 +282,17 @@ Public Class Form4
                 sngSum = sngSum + sngV1(intI)
             Next intI
             sngDiff = Math.Abs(sngSum - sngSM) 'Difference acceptable for circular curve.
-            ' Since sngK12 - sngK11 = sngL2 - 2*intL, this is sngSM/(sngL2 - intL), the plateau
-            ' whose trapezoid matches the measured total. sngP, sngQ and the stations stay as they
-            ' are, so only the circular part takes the new value on the next pass. The loop ends
-            ' only when a pass sums to within 0.1 mm of sngSM.
-            sngPV = (2 * sngSM) / (sngL2 + (sngK12 - sngK11)) 'New value of circular versine
+            ' The excess of the sum over sngSM is shared among the stations intK15+1 to
+            ' intK17-1, whose versines all move with sngPV. sngP, sngQ and the stations stay as
+            ' they are. The loop ends when a pass sums to within 0.1 mm of sngSM.
+            sngPV = sngPV - (sngSum - sngSM) / (intK17 - 1 - intK15) 'New value of circular versine
         Loop
     End Sub
     Private Sub Slews()
         For intI = 1 To intK  'Arrive at slews from the difference of V(P)- V(E)
             sngA(intI) = sngV1(intI) - sngV(intI) 'The value of difference of V(P)-V(E) is
         Next intI 'the value of slew required to alter the length of the transition.
+        sngS(1) = 0
         sngS(intI) = 0
         sngS1 = 0 'Arrive at the Total slew from the Difference in slews
         sngH1 = 0
@@ -555,15 +558,15 @@ Case4:
     End Sub
 
     Private Sub btnFI1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFI1.Click
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strFI1 = SFD1.FileName
         FileOpen(2, strFI1, OpenMode.Output)
         Call Print_Results()
         FileClose()
         strTamping = InputBox("Do You want Tamping Data?", "Say Yes or No", "NO")
-        ' Only the exact text "NO" skips this step. "no" or Cancel, which gives empty text, go on.
-        If (strTamping <> "NO") Then
-            SFD1.ShowDialog()
+        ' "NO" in any case, or Cancel, which gives empty text, skips this step.
+        If UCase(strTamping) <> "NO" And strTamping <> "" Then
+            If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             strFI2 = SFD1.FileName
             FileOpen(3, strFI2, OpenMode.Output)
             Call Print_Tamping()
@@ -620,6 +623,18 @@ Case4:
                 Else
                     Print(2, TAB(intL2), "+", TAB(50), "|", TAB(intL3), "*")
                 End If
+            ElseIf intL2 < 50 And intL2 = intL3 Then
+                Print(2, TAB(intL2), ".", TAB(50), "|")
+            ElseIf intL2 < 50 And intL3 < 50 Then
+                If intL2 < intL3 Then
+                    Print(2, TAB(intL2), "+", TAB(intL3), "*", TAB(50), "|")
+                Else
+                    Print(2, TAB(intL3), "*", TAB(intL2), "+", TAB(50), "|")
+                End If
+            ElseIf intL3 < 50 And intL2 = 50 Then
+                Print(2, TAB(intL3), "*", TAB(50), ".")
+            ElseIf intL3 < 50 Then
+                Print(2, TAB(intL3), "*", TAB(50), "|", TAB(intL2), "+")
             ElseIf intL2 > 50 And intL3 = 50 Then
                 Print(2, TAB(50), ".", TAB(intL2), "+")
             ElseIf intL2 = 50 And intL3 > 50 Then
@@ -657,16 +672,19 @@ Case4:
     Private Sub Print_Tamping()
         Dim intNS, intJ As Integer
         Dim strD As String
-        ' This local table hides the field sngFS and holds up to 200 stations.
-        Dim sngFS(200, 20) As Single
+        ' This local table hides the field sngFS and holds up to 300 stations.
+        Dim sngFS(300, 20) As Single
         strD = InputBox("Give sleeper Density 1660/1540/1310 sleepers/km", "Sleeper Density ?", "1660")
-        ' Any other answer leaves intNS at 0, so no sleeper columns are computed or printed.
         If strD = "1660" Then
             intNS = 17
         ElseIf strD = "1540" Then
             intNS = 15
         ElseIf strD = "1310" Then
             intNS = 13
+        Else
+            MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
+            FileClose()
+            Exit Sub
         End If
         For intI = 1 To intK
             sngFS(intI, 1) = sngS(intI)
@@ -726,15 +744,18 @@ Case4:
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        PrintDocument1.Print()
     End Sub
     Private Sub CaptureScreen()
         Dim mygraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, mygraphics)
         Dim memorygraphics As Graphics = Graphics.FromImage(Memoryimage)
         memorygraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memorygraphics.Dispose()
+        mygraphics.Dispose()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         e.Graphics.DrawImage(Memoryimage, 0, 0)
@@ -765,8 +786,8 @@ Case4:
         Next intI 'intI        'To separate Ve, Vp and Slew or only the versines
         intOpt = 0
         intM1 = 0
-        ' MsgBox returns 6 for Yes. Yes plots slews and scales Y from the largest versine. No
-        ' leaves slews out and scales Y from the slew range.
+        ' MsgBox returns 6 for Yes. Yes plots slews and scales Y from the slew range. No leaves
+        ' slews out and scales Y from the largest versine.
         intOpt = MsgBox("Default Chart is for Ve,Vp and Slew", vbYesNo, "Click No if you want Chart for Ve and Vp only")
         lblN6.Visible = False
         Chart1.Visible = True
@@ -780,7 +801,7 @@ Case4:
         If intK5 < 1 Then
             intK5 = 1
         End If
-        If intOpt <> 6 Then
+        If intOpt = 6 Then
             ' 10 per 200 mm of range, rounded, never under 20. A range of 1500 gives 80.
             intM1 = 10 * Int(sngTM / 200 + 0.5)
         Else : intM1 = 10 * Int(sngVM / 200 + 0.5)
@@ -814,7 +835,7 @@ Case4:
     End Sub
 
     Private Sub btnFI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFI.Click
-        OFD1.ShowDialog()
+        If OFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         txtFI.Text = OFD1.FileName
     End Sub
 

@@ -69,6 +69,21 @@ Public Class Form4Tests
         Assert.Equal(lstFresh, Results(Compute(frm)))
     End Sub
 
+    ' Cancel ends Compute; a versine too large for the curve ends with a message; the next
+    ' Compute then runs.
+    <Fact>
+    Public Sub ProposedVersineCancelOrTooLargeEndsCompute()
+        Dim frm As Form4 = OpenForm4()
+        frm.txtL.Text = "4"
+        Dialogs.Answer("Cancel")
+        frm.btnCompute.PerformClick()
+        Assert.False(frm.txtMaxSlew.Visible)
+        Dialogs.Answer("150", "OK")
+        frm.btnCompute.PerformClick()
+        Assert.Contains("residual Slew is too excessive", Dialogs.Seen.Last())
+        Assert.Equal("33", Compute(frm).txtMaxSlew.Text)
+    End Sub
+
     <Fact>
     Public Sub ComputeWithoutTransitionLengthComputesNothing()
         Dim frm As Form4 = OpenForm4()
