@@ -126,12 +126,11 @@ Public Class Form5
                 intL1 = intL
             End If
             intK21 = Val(txtK21.Text)
-            ' The trailing range is checked against 1.6 transition lengths, but the suggested
-            ' station uses 1.5.
+            ' The trailing range and the suggested station both use 1.6 transition lengths.
             If intK21 > intK - 1.6 * intL1 - intK9 - 0.5 Then
                 intP(6) = MsgBox("Station number from which correction is required need be changed !", 0, "Proposed station number from which correction required does not ensure required transition length")
                 lblK30.Text = "Last Station Number from which Correction is required be changed to"
-                txtK30.Text = Int(intK - 1.5 * intL1 - intK9 - 1.5)
+                txtK30.Text = Int(intK - 1.6 * intL1 - intK9 - 1.5)
                 lblK30.Visible = True
                 txtK30.Visible = True
                 Exit Sub
@@ -208,7 +207,7 @@ Public Class Form5
         ' station below intK1.
         If Math.Abs(sngS1 - sngS) > 0.01 Then
             If sngS1 <= sngS Then
-                sngCOR = (sngS1 - sngS) / (intK1 - 1)
+                sngCOR = (sngS - sngS1) / (intK1 - 1)
             Else
                 sngCOR = (sngS - sngS1) / (intK1 - 1)
             End If
@@ -262,19 +261,23 @@ Public Class Form5
         strFI = txtFI.Text
         intK = 1
         ' Each value read goes into the next index from 1, and intK ends at the last index
-        ' filled. The arrays stop at index 300.
+        ' filled. sngV is enlarged when a value does not fit.
         FileOpen(1, strFI, OpenMode.Input)
-        While Not EOF(1)
-            Input(1, sngV(intK))
-            intK = intK + 1
-        End While
-        intK = intK - 1
-        lblK.Visible = True
-        txtK.Visible = True
-        txtK.Text = Format(intK, "###")
-        intK9 = Val(txtK9.Text)
-        intL = Val(txtL.Text)
-        FileClose(1)
+        Try
+            While Not EOF(1)
+                If intK > UBound(sngV) Then ReDim Preserve sngV(intK)
+                Input(1, sngV(intK))
+                intK = intK + 1
+            End While
+            intK = intK - 1
+            lblK.Visible = True
+            txtK.Visible = True
+            txtK.Text = Format(intK, "###")
+            intK9 = Val(txtK9.Text)
+            intL = Val(txtL.Text)
+        Finally
+            FileClose(1)
+        End Try
     End Sub
     Private Sub btnVeShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVeShow.Click
         Call Read_ExVersines()
@@ -357,18 +360,20 @@ Public Class Form5
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        ' The printer settings from the dialog are applied only when OK is chosen.
-        PrintDocument1.Print()
     End Sub
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         ' This copies the screen area under the form, so any window covering the form is copied
         ' too.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         e.Graphics.DrawImage(Memoryimage, 0, 0)

@@ -355,6 +355,7 @@ Public Class Form6
         ' After the loop intI is intK + 1, so this clears the element one past the last station.
         ' Print_Tamping reads that element as the following slew when it interpolates the last
         ' station.
+        sngS(1) = 0
         sngS(intI) = 0
         sngS1 = 0
         sngH1 = 0
@@ -569,7 +570,7 @@ ERASE_TAB:
         Call Clear_all()
     End Sub
     Private Sub btnFI1_Click(sender As Object, e As EventArgs) Handles btnFI1.Click
-        SFD1.ShowDialog()
+        If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strFI1 = SFD1.FileName
         FileOpen(2, strFI1, OpenMode.Output)
         Call Print_Results()
@@ -578,7 +579,7 @@ ERASE_TAB:
         ' Cancel writes nothing more.
         intP(12) = MsgBox("Click Yes if you want slews at 1.2/1.3 m interval Click No if you want slews at alternate _ sleepers within the stations", MsgBoxStyle.YesNoCancel, "Do you want Tamping Data?")
         If intP(12) = 7 Then
-            SFD1.ShowDialog()
+            If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             Dim strTamp As String = SFD1.FileName
             FileOpen(3, strTamp, OpenMode.Output)
             Call Print_Tamping()
@@ -608,15 +609,15 @@ ERASE_TAB:
         Dim intN8 As Integer
         Dim intN9 As Integer
         Dim sngV2 As Single
-        sngV2 = Math.Abs(sngV(1))
+        sngV2 = Math.Max(Math.Abs(sngV(1)), Math.Abs(sngV1(1)))
         For intI = 2 To intK
-            If sngV2 > Math.Abs(sngV(intI)) = True Then
+            If sngV2 > Math.Max(Math.Abs(sngV(intI)), Math.Abs(sngV1(intI))) = True Then
             Else
-                sngV2 = Math.Abs(sngV(intI))
+                sngV2 = Math.Max(Math.Abs(sngV(intI)), Math.Abs(sngV1(intI)))
             End If
         Next
         ' Scale of the text diagram in mm per column, picked from the largest absolute existing
-        ' versine. Column 55 is the zero axis, so a versine of 40 at 4 mm per column plots at
+        ' or proposed versine. Column 55 is the zero axis, so a versine of 40 at 4 mm per column plots at
         ' column 65.
         If sngV2 <= 50 Then
             intNP = 4
@@ -701,8 +702,7 @@ ERASE_TAB:
         Dim intN6 As Integer
         Dim intN7 As Integer
         Dim strDensity As String
-        ' 1660, 1540 and 1310 map to 17, 15 and 13 sleeper spaces per station. Any other entry
-        ' leaves intN6 at 0, so no sleeper columns are printed.
+        ' 1660, 1540 and 1310 map to 17, 15 and 13 sleeper spaces per station.
         strDensity = InputBox("Give sleeper Density 1660/1540/1310 sleepers/km", "Sleeper Density ?", "1660")
         If strDensity = "1660" Then
             intN6 = 17
@@ -710,6 +710,10 @@ ERASE_TAB:
             intN6 = 15
         ElseIf strDensity = "1310" Then
             intN6 = 13
+        Else
+            MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
+            FileClose()
+            Exit Sub
         End If
         For intI = 1 To intK
             sngSL(intI, 1) = sngS(intI)
@@ -823,6 +827,7 @@ ERASE_TAB:
         Dim sngSG As Single
         For intI = 1 To intOB
             intN = intO(intI)
+            If intN < 7 Or intN + 7 > UBound(sngS) Then Continue For
 
             ' A point is skipped when its computed slew is zero, opposite in sign to the limit, or
             ' no larger in size than the limit.
@@ -892,7 +897,7 @@ ERASE_TAB:
     End Sub
     Private Sub btnFI_Click(sender As Object, e As EventArgs) Handles btnFI.Click
         On Error GoTo OFDERR
-        OFD1.ShowDialog()
+        If OFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         txtFI.Text = OFD1.FileName
         txtL1.Focus()
         Exit Sub
@@ -909,8 +914,8 @@ OFDERR:
         End If
     End Sub
     Public Sub Max_min_slews()
-        intStn1 = 0
-        intStn2 = 0
+        intStn1 = 1 - intK9
+        intStn2 = 1 - intK9
         sngSMAX = sngS(1)
         sngSMIN = sngS(1)
         For intI = 2 To intK
@@ -972,17 +977,20 @@ OFDERR:
         PDG1.PrinterSettings = PrintDocument1.PrinterSettings
         If PDG1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PDG1.PrinterSettings
+            PrintDocument1.Print()
         End If
-        PrintDocument1.Print()
     End Sub
     Private Sub CaptureScreen()
         Dim mygraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, mygraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         ' Copies the screen area under the form, title bar included, so any window lying over it
         ' is captured too.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        mygraphics.Dispose()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         e.Graphics.DrawImage(Memoryimage, 0, 0)

@@ -93,19 +93,19 @@ Public Class Form6Tests
     End Sub
 
     ' After Reset a shorter curve gives what a fresh form gives, though a longer curve came first:
-    ' its slews are all outward, so no station is named for the min slew.
+    ' its slews are all outward, so the min slew (0) is at the first station.
     <Fact>
     Public Sub ShorterCurveAfterResetGivesAFreshFormsResults()
         Dim frm As Form6 = Compute("", "1", "reverse-short.txt")
         frm.btnGR1.PerformClick()
         Dim lstFresh = GridRows(frm.Grid1)
-        Assert.Equal("", frm.txtStn2.Text)
+        Assert.Equal("1", frm.txtStn2.Text)
         Dispose()
         Compute("11").btnReset.PerformClick()
         frm = Compute("", "1", "reverse-short.txt")
         frm.btnGR1.PerformClick()
         Assert.Equal(lstFresh, GridRows(frm.Grid1))
-        Assert.Equal("", frm.txtStn2.Text)
+        Assert.Equal("1", frm.txtStn2.Text)
     End Sub
 
     <Fact>
