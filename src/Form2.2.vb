@@ -299,9 +299,9 @@ L0:
         intP(8) = MsgBox("Data Entry through a file?", _
         MsgBoxStyle.YesNo, "Select Data Entry mode")
 
-        ' MsgBox returns 6 when Yes is chosen, so 6 selects file entry. Any other answer, No
+        ' Yes selects file entry. Any other answer, No
         ' included, opens Form3 for keyboard entry.
-        If intP(8) = 6 Then
+        If intP(8) = vbYes Then
             btnFI.Visible = True
             txtFI.Visible = True
             btnFI.Focus()

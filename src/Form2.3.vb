@@ -80,29 +80,29 @@ Partial Public Class Form2
     End Sub
     Private Sub btnCompute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompute.Click
         ' Flags 1 to 11 are cleared so that a flag from an earlier run cannot abort this one. A
-        ' default MsgBox returns 1 (OK), so a flag of 1 means a message was shown.
+        ' default MsgBox returns vbOK, so a flag of vbOK means a message was shown.
         For intI = 1 To 11   'Initialising flags
             intP(intI) = 0
         Next
         Grid1.RowCount = 1
         'Validating Entries
         Check_Entries()
-        If intP(1) = 1 Then Exit Sub
-        If intP(2) = 1 Then Exit Sub
-        If intP(3) = 1 Then Exit Sub
-        If intP(4) = 1 Then Exit Sub
-        If intP(5) = 1 Then Exit Sub
+        If intP(1) = vbOK Then Exit Sub
+        If intP(2) = vbOK Then Exit Sub
+        If intP(3) = vbOK Then Exit Sub
+        If intP(4) = vbOK Then Exit Sub
+        If intP(5) = vbOK Then Exit Sub
         If txtL1.Visible = True And txtL1.Text = "" Then
             intP(6) = MsgBox("Enter Trailing Transition Length !", , "Forgot to give Trailing Transition Length Particulars")
-            If intP(6) = 1 Then Exit Sub
+            If intP(6) = vbOK Then Exit Sub
         End If
         If Opt1.Checked = False And opt2.Checked = False And opt3.Checked = False And opt4.Checked = False And opt5.Checked = False And opt6.Checked = False And opt7.Checked = False Then
             intP(7) = MsgBox("Select an option for output Type !", , "Forgot to select anoption button for output Type !")
-            If intP(7) = 1 Then Exit Sub
+            If intP(7) = vbOK Then Exit Sub
         End If
         If opt2.Checked = True And txtNB.Text = "" Then
             intP(9) = MsgBox("Forgot to give number of Segments !", , "Now give number of segments!")
-            If intP(9) = 1 Then Exit Sub
+            If intP(9) = vbOK Then Exit Sub
         End If
 
         lblL1.Visible = False
@@ -110,7 +110,7 @@ Partial Public Class Form2
         strZ2 = txtZ2.Text
         Call Calculate_OCC()
         Call Designed_Versines()
-        If intP(10) = 1 Or intP(11) = 1 Then
+        If intP(10) = vbOK Or intP(11) = vbOK Then
             more_curlen()
             FileClose(1)
             Exit Sub
@@ -125,7 +125,7 @@ Partial Public Class Form2
             sngSMIN1 = 50
             Do While Math.Abs(sngSMAX1 - sngSMIN1) > 10
                 Call Circular()
-                If intP(10) = 1 Or intP(11) = 1 Then  ' For add / delete extremity
+                If intP(10) = vbOK Or intP(11) = vbOK Then  ' For add / delete extremity
                     more_curlen()
                     FileClose(1)
                     Exit Sub
@@ -141,14 +141,14 @@ Partial Public Class Form2
                 ' The curve is recomputed with the new sngOCC, so the extremity check and the next
                 ' AssignVersine1 use it.
                 Call Circular()
-                If intP(10) = 1 Or intP(11) = 1 Then
+                If intP(10) = vbOK Or intP(11) = vbOK Then
                     more_curlen()
                     FileClose(1)
                     Exit Sub
                 End If
             Loop
             Call Correcting_couple()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 Reset()
                 Exit Sub
             End If
@@ -202,7 +202,7 @@ Partial Public Class Form2
                 intN1(4) = Val(txtN4.Text) + intK9
             End If
             Call Compound()
-            If intP(10) = 1 Or intP(11) = 1 Then
+            If intP(10) = vbOK Or intP(11) = vbOK Then
                 more_curlen()
                 FileClose()
                 Exit Sub
@@ -210,7 +210,7 @@ Partial Public Class Form2
             Call assignversine2()
             Call slews()
             Call Correcting_couple()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 clear_all()
                 Exit Sub
             End If
@@ -231,7 +231,7 @@ Partial Public Class Form2
             btnGR1.Enabled = True
             Call Cum_existing()
             Call cum_Proposed()
-            ' With vbInformation MsgBox returns 1, so this hint appears only until intN2 holds
+            ' With vbInformation MsgBox returns vbOK, so this hint appears only until intN2 holds
             ' that result.
             If intN2 <> 1 Then
                 intN2 = MsgBox("For next and Subsequent trial with same number of segments use Next Trial Button", vbInformation, "If you want further trials !")
@@ -243,7 +243,7 @@ Partial Public Class Form2
         If opt3.Checked = True Then
             strMethod = "solution by Averaging Method"
             Call average()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 clear_all()
                 Exit Sub
             End If
@@ -253,7 +253,7 @@ Partial Public Class Form2
         If opt4.Checked = True Then
             strMethod = "Part Curve Solution "
             Call Part_Curve()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 clear_all()
                 Exit Sub
             End If
@@ -263,7 +263,7 @@ Partial Public Class Form2
         If opt6.Checked = True Then
             strMethod = "Restricted Slew solution"
             Call Restricted_Slews()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 clear_all()
                 Exit Sub
             End If
@@ -533,7 +533,7 @@ Partial Public Class Form2
             Loop
         Else
             intPart = MsgBox("residual Slew is too excessive at the end of curve!", MsgBoxStyle.Exclamation, "Select another option!")
-            If intPart = 1 Then Exit Sub
+            If intPart = vbOK Then Exit Sub
         End If
     End Sub
 End Class

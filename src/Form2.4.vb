@@ -179,7 +179,7 @@ Partial Public Class Form2
             Call Circular()
 
             '***************** In this loop max intN1 among the break points is identified .
-            If intP(10) = 1 Or intP(11) = 1 Then
+            If intP(10) = vbOK Or intP(11) = vbOK Then
                 Call more_curlen()
                 'input data op27 will open at the calling stage
                 FileClose(1)
@@ -276,8 +276,8 @@ Partial Public Class Form2
     Private Sub btnNeed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNeed.Click
         intP(4) = 0
         If txtL.Text = "" Then intP(4) = MsgBox("Enter Transition Length!", MsgBoxStyle.OkOnly, "Forgot to give Transition Length Particulars")
-        ' An OkOnly MsgBox returns 1, so a missing transition length skips the whole check.
-        If intP(4) = 1 Then GoTo line2
+        ' An OkOnly MsgBox returns vbOK, so a missing transition length skips the whole check.
+        If intP(4) = vbOK Then GoTo line2
         Call Calculate_OCC()
 
 
@@ -502,9 +502,8 @@ line2:
             sngV2(intI) = sngV(intI)
         Next intI
 
-        intButtonClick = 6
-        ' 6 is the Yes result of a YesNo MsgBox.
-        Do While intButtonClick = 6
+        intButtonClick = vbYes
+        Do While intButtonClick = vbYes
             sngDiff = 8
             'The maximum Abs value of any variation compared with the average is choosen from the program
             Do While Math.Abs(sngDiff) >= 6
@@ -529,7 +528,7 @@ line2:
 
             Call Correcting_couple()
 
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 Reset()
                 Exit Sub
             End If
@@ -565,7 +564,7 @@ line2:
 
 
             intButtonClick = MsgBox("One more round of iteration Yes/No ?", MsgBoxStyle.YesNo, "Want to Continue?")
-            If intButtonClick = 6 Then
+            If intButtonClick = vbYes Then
                 ' The smoothed versines feed the next Yes round, so each round averages again.
                 For intI = 2 To intK - 1
                     sngV2(intI) = sngV1(intI)

@@ -80,7 +80,7 @@ Partial Public Class Form2
                 Next
                 Call slews()
                 Call Correcting_couple()
-                If (intPart = 1) Then
+                If (intPart = vbOK) Then
                     Exit Sub
                 End If
                 Call Rounding()
@@ -347,7 +347,7 @@ Partial Public Class Form2
             Call Correcting_couple()
             ' When Correcting_couple sets intPart to 1, the whole screen is reset and no result is
             ' shown.
-            If (intPart = 1) Then
+            If (intPart = vbOK) Then
                 Call clear_all()
                 Exit Sub
             End If

@@ -345,11 +345,11 @@ set_of_exist:
         ' intP(4) is cleared after Check_Entries, so only flags 1, 2, 3 and 5 can stop Form4 from
         ' opening.
         intP(4) = 0
-        If intP(1) = 1 Then Exit Sub
-        If intP(2) = 1 Then Exit Sub
-        If intP(3) = 1 Then Exit Sub
-        If intP(4) = 1 Then Exit Sub
-        If intP(5) = 1 Then Exit Sub
+        If intP(1) = vbOK Then Exit Sub
+        If intP(2) = vbOK Then Exit Sub
+        If intP(3) = vbOK Then Exit Sub
+        If intP(4) = vbOK Then Exit Sub
+        If intP(5) = vbOK Then Exit Sub
 
         Form4.Show()
         Form4.txtL.Text = ""
@@ -369,11 +369,11 @@ set_of_exist:
         Check_Entries()
         ' As in opt7_Click, intP(4) is cleared so that it can never block Form5.
         intP(4) = 0
-        If intP(1) = 1 Then Exit Sub
-        If intP(2) = 1 Then Exit Sub
-        If intP(3) = 1 Then Exit Sub
-        If intP(4) = 1 Then Exit Sub
-        If intP(5) = 1 Then Exit Sub
+        If intP(1) = vbOK Then Exit Sub
+        If intP(2) = vbOK Then Exit Sub
+        If intP(3) = vbOK Then Exit Sub
+        If intP(4) = vbOK Then Exit Sub
+        If intP(5) = vbOK Then Exit Sub
 
         Form5.Show()
         Form5.btnVeShow.Visible = True

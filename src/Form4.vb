@@ -35,7 +35,7 @@ Public Class Form4
         Next intI 'intI
 
         If txtL.Text = "" Then intP(4) = MsgBox("Enter Transition Length!", , "Forgot to give Transition Length Particulars")
-        If intP(4) = 1 Then Exit Sub
+        If intP(4) = vbOK Then Exit Sub
         strZ1 = txtZ1.Text
         strZ2 = txtZ2.Text
         strFI = txtFI.Text
@@ -91,16 +91,16 @@ Public Class Form4
         If sngPV = 0 Then FileClose() : Exit Sub
         strMethod = "Design as True Circular curve"
         Call Circular()
-        If intP(1) = 1 Then
+        If intP(1) = vbOK Then
             FileClose()
-        ElseIf intP(2) = 1 Then
+        ElseIf intP(2) = vbOK Then
             FileClose()
         Else
             Call AssignVersine1()
             Call Slews()
             Call Max_Min_Slews()
             Call Correcting_Couple()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 FileClose()
                 Exit Sub
             End If
@@ -161,7 +161,7 @@ Public Class Form4
         intK16 = Int(sngK12)
         intK17 = Int(sngK13 + 1)
         If intK14 < 1 Then
-            ' An OK-only MsgBox returns 1. btnCompute_Click tests intP(1) and intP(2) to skip the
+            ' An OK-only MsgBox returns vbOK. btnCompute_Click tests intP(1) and intP(2) to skip the
             ' design.
             intP(1) = MsgBox("Add stations before starting station, Revise first station number and re-run the program using Reset button", vbExclamation, "The Calculated beginning of the curve is before the First station !")
             lblN7.Text = "Number of stations to be Added before starting station"
@@ -364,9 +364,9 @@ Public Class Form4
                 Call Slews()
             Loop
         Else
-            ' An OK-only MsgBox returns 1, which tells btnCompute_Click to stop.
+            ' An OK-only MsgBox returns vbOK, which tells btnCompute_Click to stop.
             intPart = MsgBox("residual Slew is too excessive at the end of curve!", vbExclamation, "Select another option!")
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 Exit Sub
             End If
         End If
@@ -786,7 +786,7 @@ Case4:
         Next intI 'intI        'To separate Ve, Vp and Slew or only the versines
         intOpt = 0
         intM1 = 0
-        ' MsgBox returns 6 for Yes. Yes plots slews and scales Y from the slew range. No leaves
+        ' Yes plots slews and scales Y from the slew range. No leaves
         ' slews out and scales Y from the largest versine.
         intOpt = MsgBox("Default Chart is for Ve,Vp and Slew", vbYesNo, "Click No if you want Chart for Ve and Vp only")
         lblN6.Visible = False
@@ -801,7 +801,7 @@ Case4:
         If intK5 < 1 Then
             intK5 = 1
         End If
-        If intOpt = 6 Then
+        If intOpt = vbYes Then
             ' 10 per 200 mm of range, rounded, never under 20. A range of 1500 gives 80.
             intM1 = 10 * Int(sngTM / 200 + 0.5)
         Else : intM1 = 10 * Int(sngVM / 200 + 0.5)
@@ -814,7 +814,7 @@ Case4:
         For intI = 1 To intK
             Chart1.Series("Ex. Versines").Points.AddXY(intI - intK9, sngV(intI))
             Chart1.Series("Proposed Versines").Points.AddXY(intI - intK9, sngV1(intI))
-            If intOpt = 6 Then
+            If intOpt = vbYes Then
                 Chart1.Series("Slews").Points.AddXY(intI - intK9, sngS(intI))
             End If
         Next intI

@@ -25,10 +25,9 @@ Public Class Form5
         txtK9.Text = Form2.txtK9.Text
         txtFI.Text = Form2.txtFI.Text
         txtL.Text = Form2.txtL.Text
-        ' Style 4 shows Yes and No buttons, and 6 is the value returned for Yes. intP(4) keeps
-        ' that answer for btnCompute_Click.
-        intP(4) = MsgBox(" Say Yes if they are different", 4, "Are the Transition lengths for Leading and Trailing End are Different ?")
-        If intP(4) = 6 Then
+        ' intP(4) keeps the answer for btnCompute_Click.
+        intP(4) = MsgBox(" Say Yes if they are different", MsgBoxStyle.YesNo, "Are the Transition lengths for Leading and Trailing End are Different ?")
+        If intP(4) = vbYes Then
             txtL1.Visible = True
             txtL1.ReadOnly = False
             txtL1.Focus()
@@ -65,10 +64,10 @@ Public Class Form5
         ' intK9 = -4, and array index 1 is shown as station 5.
         intK9 = 1 - intK9
         If Chk1.Checked = True Then
-            ' Style 0 shows only an OK button, which returns 1. A missing entry therefore always
+            ' An OK-only MsgBox returns vbOK. A missing entry therefore always
             ' ends the computation.
-            If txtK20.Text = "" Then intP(1) = MsgBox("Enter Station No for leading Transitionup to which Correction required !", 0, "Forgot to give Station number up to which correction required")
-            If intP(1) = 1 Then
+            If txtK20.Text = "" Then intP(1) = MsgBox("Enter Station No for leading Transitionup to which Correction required !", MsgBoxStyle.OkOnly, "Forgot to give Station number up to which correction required")
+            If intP(1) = vbOK Then
                 Exit Sub
             End If
             intK20 = Val(txtK20.Text)
@@ -76,7 +75,7 @@ Public Class Form5
             ' The leading range must cover at least 1.5 transition lengths. For example, L = 10
             ' and first station 1 require intK11 >= 15, and 15 is then suggested.
             If intK11 < 1.5 * intL Then
-                intP(5) = MsgBox("Station number to which correction is required need be changed !", 0, "Proposed station number to which correction required does not ensure required transition length")
+                intP(5) = MsgBox("Station number to which correction is required need be changed !", MsgBoxStyle.OkOnly, "Proposed station number to which correction required does not ensure required transition length")
                 lblK30.Text = "Earliest Station Number to which Correction is required be changed to"
                 txtK30.Text = Int(1.5 * intL - intK9 + 0.5)
                 lblK30.Visible = True
@@ -103,32 +102,32 @@ Public Class Form5
         End If
         If Chk2.Checked = True Then
             If txtK21.Text = "" Then
-                intP(2) = MsgBox("Enter Station No for Trailing Tansition from which Correction required !", 0, "Forgot to give Station number from which correction required")
-                If intP(2) = 1 Then
+                intP(2) = MsgBox("Enter Station No for Trailing Tansition from which Correction required !", MsgBoxStyle.OkOnly, "Forgot to give Station number from which correction required")
+                If intP(2) = vbOK Then
                     Exit Sub
                 End If
             End If
-            If intP(4) = 6 Then
+            If intP(4) = vbYes Then
                 If txtL1.Text = "" Then
-                    intP(3) = MsgBox("Enter Length of Trailing Transition to which Correction required !", 48, "Forgot to give  Length for Trailing Tansition !")
-                    If intP(3) = 1 Then
+                    intP(3) = MsgBox("Enter Length of Trailing Transition to which Correction required !", MsgBoxStyle.Exclamation, "Forgot to give  Length for Trailing Tansition !")
+                    If intP(3) = vbOK Then
                         Exit Sub
                     End If
                 End If
             End If
-            If intP(4) = 6 Then
+            If intP(4) = vbYes Then
                 intL1 = Val(txtL1.Text)
                 ' intL is overwritten with the trailing length because Versines reads intL. The
                 ' leading case has already used the original value by this point.
                 intL = intL1
             End If
-            If intP(4) <> 6 Then
+            If intP(4) <> vbYes Then
                 intL1 = intL
             End If
             intK21 = Val(txtK21.Text)
             ' The trailing range and the suggested station both use 1.6 transition lengths.
             If intK21 > intK - 1.6 * intL1 - intK9 - 0.5 Then
-                intP(6) = MsgBox("Station number from which correction is required need be changed !", 0, "Proposed station number from which correction required does not ensure required transition length")
+                intP(6) = MsgBox("Station number from which correction is required need be changed !", MsgBoxStyle.OkOnly, "Proposed station number from which correction required does not ensure required transition length")
                 lblK30.Text = "Last Station Number from which Correction is required be changed to"
                 txtK30.Text = Int(intK - 1.6 * intL1 - intK9 - 1.5)
                 lblK30.Visible = True

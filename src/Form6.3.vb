@@ -107,37 +107,37 @@ Public Class Form6
             intP(intI) = 0
         Next
         If txtZ1.Text = "" Then
-            ' A message box with only an OK button returns 1, so any missing field ends the click.
+            ' A message box with only an OK button returns vbOK, so any missing field ends the click.
             intP(1) = MsgBox("Select Section Particulars !", , "Forgot to give Section Particulars")
-            If intP(1) = 1 Then Exit Sub
+            If intP(1) = vbOK Then Exit Sub
         End If
         If (txtZ2.Text = "") Then
             intP(2) = MsgBox("Enter Curve number! !", , "Forgot to give Curve number")
-            If intP(2) = 1 Then Exit Sub
+            If intP(2) = vbOK Then Exit Sub
         End If
         If (txtFI.Text = "") Then
             intP(3) = MsgBox("Select Input file !", , "Forgot to select input file")
-            If intP(3) = 1 Then Exit Sub
+            If intP(3) = vbOK Then Exit Sub
         End If
         If txtL1.Text = "" Then
             intP(4) = MsgBox("Enter Transition Length!", , "Forgot to give Transition Length Particulars")
-            If intP(4) = 1 Then Exit Sub
+            If intP(4) = vbOK Then Exit Sub
         End If
         If txtK9.Text = "" Then
             intP(5) = MsgBox("Enter Station Number of First Station !", , "Forgot to enter details of First Station Number")
-            If intP(5) = 1 Then Exit Sub
+            If intP(5) = vbOK Then Exit Sub
         End If
         If txtL2.Visible = True And txtL2.Text = "" Then
             intP(6) = MsgBox("Enter Trailing Transition Length !", , "Forgot to give Trailing Transition Length Particulars")
-            If intP(6) = 1 Then Exit Sub
+            If intP(6) = vbOK Then Exit Sub
         End If
         If Opt1.Checked = False And opt2.Checked = False Then
             intP(7) = MsgBox("Select an option for output Type !", , "Forgot to select anoption button for output Type !")
-            If intP(7) = 1 Then Exit Sub
+            If intP(7) = vbOK Then Exit Sub
         End If
         If Opt1.Checked = True And txtJn.Text = "" Then
             intP(8) = MsgBox("Select the Junction Station!", , "Forgot to select Junction Station in case 1!")
-            If intP(8) = 1 Then Exit Sub
+            If intP(8) = vbOK Then Exit Sub
         End If
         lblInst.Visible = False
         strZ1 = txtZ1.Text
@@ -197,7 +197,7 @@ Public Class Form6
             Call Versines()
             Call Slews()
             Call correcting_couple()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 Call Clear_all()
                 Exit Sub
             End If
@@ -217,7 +217,7 @@ Public Class Form6
             Call Versines()
             Call Slews()
             Call correcting_couple()
-            If intPart = 1 Then
+            If intPart = vbOK Then
                 Call Clear_all()
                 Exit Sub
             End If
@@ -410,10 +410,10 @@ TREATING_THE_END_KINK:
             End If
 
         Else
-            ' An OK-only message box always returns 1, so intPart becomes 1 and the caller resets
+            ' An OK-only message box always returns vbOK, so intPart becomes vbOK and the caller resets
             ' the form.
             intPart = MsgBox("residual Slew is too excessive at the end of curve!", MsgBoxStyle.Exclamation, "Select another option!")
-            If intPart = 1 Then GoTo ERASE_TAB
+            If intPart = vbOK Then GoTo ERASE_TAB
 
         End If
 
@@ -575,17 +575,17 @@ ERASE_TAB:
         FileOpen(2, strFI1, OpenMode.Output)
         Call Print_Results()
         FileClose()
-        ' Yes returns 6 and opens Form8. No returns 7 and writes alternate-sleeper data here.
+        ' Yes opens Form8. No writes alternate-sleeper data here.
         ' Cancel writes nothing more.
         intP(12) = MsgBox("Click Yes if you want slews at 1.2/1.3 m interval Click No if you want slews at alternate _ sleepers within the stations", MsgBoxStyle.YesNoCancel, "Do you want Tamping Data?")
-        If intP(12) = 7 Then
+        If intP(12) = vbNo Then
             If SFD1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             Dim strTamp As String = SFD1.FileName
             FileOpen(3, strTamp, OpenMode.Output)
             Call Print_Tamping()
             FileClose()
         End If
-        If intP(12) = 6 Then
+        If intP(12) = vbYes Then
             Form8.Show()
         End If
     End Sub
@@ -872,9 +872,8 @@ ERASE_TAB:
         btnCompute.Enabled = True
     End Sub
     Private Sub btnNext1_Click(sender As Object, e As EventArgs) Handles btnNext1.Click
-        ' Yes returns 6.
         intP(8) = MsgBox("Data Entry through a file?", MsgBoxStyle.YesNo, "Select Data Entry mode")
-        If intP(8) = 6 Then
+        If intP(8) = vbYes Then
             btnFI.Visible = True
             txtFI.Visible = True
             btnFI.Focus()
