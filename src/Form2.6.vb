@@ -1,5 +1,4 @@
 Imports System.Math
-Imports Sgraph = System.Drawing.Graphics
 
 Partial Public Class Form2
     Inherits System.Windows.Forms.Form
@@ -264,11 +263,11 @@ set_of_exist:
 
     End Sub
     Private Sub CaptureScreen()
-        Dim myGraphics As Sgraph = Me.CreateGraphics()
+        Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
         If Memoryimage IsNot Nothing Then Memoryimage.Dispose()
         Memoryimage = New Bitmap(s.Width, s.Height, myGraphics)
-        Dim memoryGraphics As Sgraph = Sgraph.FromImage(Memoryimage)
+        Dim memoryGraphics As Graphics = Graphics.FromImage(Memoryimage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
         memoryGraphics.Dispose()
         myGraphics.Dispose()
