@@ -183,7 +183,6 @@ set_of_exist:
             intP0 = 13
         Else
             MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
-            FileClose()
             Exit Sub
         End If
         For intI = 1 To intK

@@ -683,7 +683,6 @@ Case4:
             intNS = 13
         Else
             MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
-            FileClose()
             Exit Sub
         End If
         For intI = 1 To intK
@@ -786,8 +785,8 @@ Case4:
         Next intI 'intI        'To separate Ve, Vp and Slew or only the versines
         intOpt = 0
         intM1 = 0
-        ' Yes plots slews and scales Y from the slew range. No leaves
-        ' slews out and scales Y from the largest versine.
+        ' Yes plots slews and scales Y from the slew range. No leaves slews out and scales Y from
+        ' the largest versine.
         intOpt = MsgBox("Default Chart is for Ve,Vp and Slew", vbYesNo, "Click No if you want Chart for Ve and Vp only")
         lblN6.Visible = False
         Chart1.Visible = True

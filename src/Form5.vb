@@ -205,11 +205,7 @@ Public Class Form5
         ' This only runs when the sums differ by more than 0.01. The same amount is added to every
         ' station below intK1.
         If Math.Abs(sngS1 - sngS) > 0.01 Then
-            If sngS1 <= sngS Then
-                sngCOR = (sngS - sngS1) / (intK1 - 1)
-            Else
-                sngCOR = (sngS - sngS1) / (intK1 - 1)
-            End If
+            sngCOR = (sngS - sngS1) / (intK1 - 1)
             For intI = 1 To intK1 - 1
                 sngV1(intI) = sngV1(intI) + sngCOR
             Next intI

@@ -617,8 +617,8 @@ ERASE_TAB:
             End If
         Next
         ' Scale of the text diagram in mm per column, picked from the largest absolute existing
-        ' or proposed versine. Column 55 is the zero axis, so a versine of 40 at 4 mm per column plots at
-        ' column 65.
+        ' or proposed versine. Column 55 is the zero axis, so a versine of 40 at 4 mm per column
+        ' plots at column 65.
         If sngV2 <= 50 Then
             intNP = 4
         Else
@@ -712,7 +712,6 @@ ERASE_TAB:
             intN6 = 13
         Else
             MsgBox("Sleeper Density has to be 1660, 1540 or 1310", MsgBoxStyle.OkOnly, "Sleeper Density ?")
-            FileClose()
             Exit Sub
         End If
         For intI = 1 To intK
