@@ -281,8 +281,8 @@ Public Class Form4
         Dim sng1, sngV2 As Single
         sngV2 = 5
         ' Repeats until the proposed versines sum to within 0.1 mm of the measured total. sngPV is
-        ' recomputed from the trapezoid area on each pass, while sngP and sngQ keep the slopes set
-        ' in Circular.
+        ' shifted on each pass by the excess of the sum, shared among the stations intK15+1 to
+        ' intK17-1 that move with it, while sngP and sngQ keep the slopes set in Circular.
         Do While sngV2 > 0.1
             For intI = 1 To intK
                 If intI <= intK14 Then
@@ -307,7 +307,7 @@ Public Class Form4
                 sng1 = sng1 + sngV1(intI)
             Next intI
             sngV2 = Math.Abs(sng1 - sngSM)
-            sngPV = 2 * sngSM / (sngL2 + (sngK12 - sngK11))
+            sngPV = sngPV - (sng1 - sngSM) / (intK17 - 1 - intK15)
         Loop
     End Sub
 

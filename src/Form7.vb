@@ -154,10 +154,10 @@ Public Class Form7
             txtChbegin.Text = Format(sngChbegin, "#######")
             txtChend.Text = Format(sngChend, "#######")
 
-            ' This is the number of 10 m steps, so intK + 1 stations are tabulated. sngCh and
-            ' sngRl hold 31 entries, so intK must stay within 30, which means a curve of at most
-            ' 300 m.
+            ' This is the number of 10 m steps, so intK + 1 stations are tabulated, and sngCh and
+            ' sngRl are sized to hold them.
             intK = (sngChend - sngChbegin) / 10
+            ReDim sngRl(intK), sngCh(intK)
 
             ' Each tangent-point level lies half the curve length from the intersection point,
             ' along its own gradient. Example: IP level 100, L 60, +0.5% then −1% gives 99.85 at

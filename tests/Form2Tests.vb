@@ -164,6 +164,13 @@ Public Class Form2Tests
         frm.btnCompute.PerformClick()
         Assert.Contains("not reached even after Ten thousand passes", Dialogs.Seen.Last())
         Assert.Equal("Realigned by Restricted Slew method", frm.lblN6.Text)
+        ' Cancel ends the method with no result.
+        Dispose()
+        frm = OpenForm2("curve1.txt", "1", "4")
+        frm.opt6.PerformClick()
+        Dialogs.Answer("Cancel")
+        frm.btnCompute.PerformClick()
+        Assert.Equal("", frm.txtAdmSlew.Text)
     End Sub
 
     ' The largest step is at the end of the data, between the last two stations.
