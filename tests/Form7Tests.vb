@@ -37,8 +37,8 @@ Public Class Form7Tests
         Assert.Equal("4000", frm.txtRadius.Text)
         Assert.Equal({99.85, 99.8875, 99.9, 99.8875, 99.85, 99.7875, 99.7}, Levels(frm))
         ' 1 in 25 each way is 8%, 320 m at 4000 m: 33 levels, 93.6 at both ends, 96.8 midway.
-        Dim sngLevels() As Double = Levels(Compute("A", "25", "R", "25", "F", "100"))
-        Assert.Equal({33, 93.6, 96.8, 93.6}, {sngLevels.Length, sngLevels(0), sngLevels(16), sngLevels(32)})
+        Dim dblLevels() As Double = Levels(Compute("A", "25", "R", "25", "F", "100"))
+        Assert.Equal({33, 93.6, 96.8, 93.6}, {dblLevels.Length, dblLevels(0), dblLevels(16), dblLevels(32)})
     End Sub
 
     ' 0.4% on route B rounds 12 m up to the 30 m least length, so the radius is 7500 m.
